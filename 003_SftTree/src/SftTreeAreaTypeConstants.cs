@@ -16,6 +16,12 @@ namespace SftTree
         constSftTreeRow = 0x8,
         constSftTreeCellText = 0x9,
         constSftTreeCellGraphic = 0xA,
-        constSftTreeColumnRes = 0xB
+        constSftTreeColumnRes = 0xB,
+        SftTreeAreaHeader = 0x6,
+        sftSimpleCell = 0x5,
+        sftCustomCellMain = 0x2,
+        sftCustomCellSub = 0x6,
+        sftCustomCellSubFolder = 0x0,
+        sftCustomCellVariousSingleChoice = 0xA
     }
 }

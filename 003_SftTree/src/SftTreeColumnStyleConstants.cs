@@ -18,6 +18,8 @@ namespace SftTree
         colstyleSftTreeMergeInto = 0x800,
         colstyleSftTreeTop = 0x1000,
         colstyleSftTreeVCenter = 0x2000,
-        colstyleSftTreeBottom = 0x4000
+        colstyleSftTreeBottom = 0x4000,
+        SftTreeColStyleHidden = 0x8000,
+        sftColumnCustomCellMain = 0x10000
     }
 }

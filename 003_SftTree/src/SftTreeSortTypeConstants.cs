@@ -17,6 +17,12 @@ namespace SftTree
         sortSftTreeAscCellItemData = 0x8,
         sortSftTreeDscCellItemData = 0x9,
         sortSftTreeAscItemDataString = 0xA,
-        sortSftTreeDscItemDataString = 0xB
+        sortSftTreeDscItemDataString = 0xB,
+        SftSortStringNoCaseAscending = 0xC,
+        SftSortStringNoCaseDescending = 0xD,
+        SftSortTextNoCaseAscending = 0xE,
+        SftSortTextNoCaseDescending = 0xF,
+        sftNoSort = 0x10,
+        sftHardSort = 0x11
     }
 }

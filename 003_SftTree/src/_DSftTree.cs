@@ -16,7 +16,7 @@ namespace SftTree
     [TypeLibType(TypeLibTypeFlags.FHidden | TypeLibTypeFlags.FNonExtensible | TypeLibTypeFlags.FDispatchable)]
     [Guid("6ABB9001-48F8-11CF-AC42-0040332ED4E5")]
     [InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
-    public interface _DSftTree
+    public partial interface _DSftTree
     {
         
         /// <summary>

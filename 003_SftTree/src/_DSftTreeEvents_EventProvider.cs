@@ -2142,7 +2142,7 @@ namespace SftTree {
         /// so a disposed provider is cleaned up once.
         /// </summary>
         public void Dispose() {
-            this.Finalize();
+            this.Cleanup();
             System.GC.SuppressFinalize(this);
         }
     }

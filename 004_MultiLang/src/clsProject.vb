@@ -297,7 +297,7 @@ Friend Class clsProject
                 mPdbConnection.CursorLocation = CursorLocationEnum.adUseClient
                 OpenExistingDatabase = True
             Catch ex As System.Exception
-                ShowMessage(ml_string(218, "Failed to open project Database") & vbCrLf & Err.Description, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                clsMessage.ShowMessage(ml_string(218, "Failed to open project Database") & vbCrLf & Err.Description, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             End Try
 
             ' The Get*Attribute calls leave their ByRef argument untouched when the row is
@@ -677,7 +677,7 @@ Friend Class clsProject
         SdtAfxH_Pdti = FindStdAfxH()
 
         If SdtAfxH_Pdti Is Nothing Then
-            ShowMessage("The Multi-Language header file" & vbCrLf & _
+            clsMessage.ShowMessage("The Multi-Language header file" & vbCrLf & _
                         MLHeaderName & vbCrLf & _
                         "has not been added to the project, because the Add-In" & vbCrLf & _
                         "could not find the file stdafx.h" & vbCrLf & vbCrLf & _
@@ -903,7 +903,7 @@ Friend Class clsProject
                 If rs2.RecordCount > 1 Then
                     'Multiple distinct texts for same string id and language id.
                     'Requires manual intervention.
-                    ShowMessage(String.Format(ml_string(381, "Multiple distinct texts for StringID={0} and LanguageID={1}"), _
+                    clsMessage.ShowMessage(String.Format(ml_string(381, "Multiple distinct texts for StringID={0} and LanguageID={1}"), _
                                               PresentStringid, PresentLangId), _
                                               MessageBoxButtons.OK, _
                                               MessageBoxIcon.Exclamation)

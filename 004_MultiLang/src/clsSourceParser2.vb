@@ -38,6 +38,16 @@ Public Class clsSourceParser2
             Return CType(mSubStrings(Index), SubStringInfo)
         End Get
     End Property
+    Public ReadOnly Property Item(ByVal Index As Integer) As SubStringInfo
+        Get
+            Return SubString(Index)
+        End Get
+    End Property
+    Public ReadOnly Property Statement(ByVal Index As Integer) As SubStringInfo
+        Get
+            Return SubString(Index)
+        End Get
+    End Property
     Public Property IsHidden() As Boolean
         Get
             Return mIsHidden

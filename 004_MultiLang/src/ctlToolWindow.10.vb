@@ -94,9 +94,9 @@ Partial Public Class ctlToolWindow
 
                 Select Case MultiUseInfo.Action
                     Case enumMultipleUsage.muEverywhere
-                        Res = Windows.Forms.DialogResult.Yes
+                        Res = System.Windows.Forms.DialogResult.Yes
                     Case enumMultipleUsage.muHereOnly
-                        Res = Windows.Forms.DialogResult.No
+                        Res = System.Windows.Forms.DialogResult.No
                 End Select
             Else
                 Try
@@ -161,17 +161,17 @@ Partial Public Class ctlToolWindow
 
                     MultiUseInfo.ApplyToAll = fObj.ApplyToAll
                     Select Case Res
-                        Case Windows.Forms.DialogResult.Yes
+                        Case System.Windows.Forms.DialogResult.Yes
                             MultiUseInfo.Action = enumMultipleUsage.muEverywhere
-                        Case Windows.Forms.DialogResult.No
+                        Case System.Windows.Forms.DialogResult.No
                             MultiUseInfo.Action = enumMultipleUsage.muHereOnly
-                        Case Windows.Forms.DialogResult.Cancel
+                        Case System.Windows.Forms.DialogResult.Cancel
                             MultiUseInfo.Action = enumMultipleUsage.muCancel
                     End Select
 
                     ' Cancel keeps the earlier StoredAction and clears ApplyToAll, so the next
                     ' edit asks again.
-                    If Res <> Windows.Forms.DialogResult.Cancel Then
+                    If Res <> System.Windows.Forms.DialogResult.Cancel Then
                         MultiUseInfo.StoredAction = MultiUseInfo.Action
                     Else
                         MultiUseInfo.ApplyToAll = False
@@ -185,7 +185,7 @@ Partial Public Class ctlToolWindow
             ' With at most one enabled usage, disabled usages still return Retry so callers copy
             ' the text to them.
             If Disabled > 0 Then
-                Res = Windows.Forms.DialogResult.Retry
+                Res = System.Windows.Forms.DialogResult.Retry
             End If
         End If
 
@@ -569,7 +569,7 @@ Partial Public Class ctlToolWindow
         ' No means this occurrence gets a new StringID. The clone must exist and be written to the
         ' grid, SourceScanResults and the source line before StoreText below, so the text goes to
         ' the new ID and other usages keep the old one.
-        If Res = Windows.Forms.DialogResult.No Then
+        If Res = System.Windows.Forms.DialogResult.No Then
             ' The user has chosen to modify only this occurrence
             SourceInfo.StringID = CurrentProject.CloneStringId(SourceInfo.StringID)
             uctlSource.set_CellText(Index, 1, CStr(SourceInfo.StringID))
@@ -599,7 +599,7 @@ Partial Public Class ctlToolWindow
 
         ' Make sure that all localizable controls on all forms are updated with the new string
         ' Also update all matching strings in all windows in the user interface
-        If Res = Windows.Forms.DialogResult.Yes Or Res = Windows.Forms.DialogResult.Retry Then    ' Yes = Global
+        If Res = System.Windows.Forms.DialogResult.Yes Or Res = System.Windows.Forms.DialogResult.Retry Then    ' Yes = Global
             UpdateMultipleOccurrences(SourceInfo.StringID, False, Index, Lang, NewText, False, 0)
         End If
 
@@ -656,11 +656,11 @@ Partial Public Class ctlToolWindow
 
         '   Pass in the *new* text along with whether or not to allow "Apply To All" option.
         Res = CheckForMultipleUse(SourceInfo.StringID, False, Index, NewText, AllowPersitant, False)
-        If Res = Windows.Forms.DialogResult.Cancel Then
+        If Res = System.Windows.Forms.DialogResult.Cancel Then
             Return Res
         End If
 
-        If Res = Windows.Forms.DialogResult.No Then
+        If Res = System.Windows.Forms.DialogResult.No Then
             ' The user has chosen to modify only this occurrence
             SourceInfo.StringID = CurrentProject.CloneStringId(SourceInfo.StringID)
             uctlSource.set_CellText(Index, 1, CStr(SourceInfo.StringID))
@@ -688,7 +688,7 @@ Partial Public Class ctlToolWindow
 
             ' Make sure that all localizable controls on all forms are updated with the new string
             ' Also update all matching strings in all windows in the user interface
-            If Res = Windows.Forms.DialogResult.Yes Or Res = Windows.Forms.DialogResult.Retry Then    ' Yes = Global
+            If Res = System.Windows.Forms.DialogResult.Yes Or Res = System.Windows.Forms.DialogResult.Retry Then    ' Yes = Global
                 ' This runs once per language, so every sharing row gets the text in each language
                 ' column.
                 UpdateMultipleOccurrences(SourceInfo.StringID, False, Index, Lang, NewText, False, 0)
@@ -766,7 +766,7 @@ Partial Public Class ctlToolWindow
                 ' Language source code string
                 Res = UpdateLanguageStringSource(Index, eventArgs.colNum, eventArgs.newString, False)
 
-                If Res = Windows.Forms.DialogResult.Cancel Then
+                If Res = System.Windows.Forms.DialogResult.Cancel Then
                     ' Try to make it undo the edit
                     eventArgs.newString = OldText
                 End If

@@ -370,7 +370,7 @@ Partial Public Class ctlToolWindow
             If CurrentProject.Languages.ExistsByLCID(NewCi.LCID) Then
                 Found = True
             Else
-                Dim Res As System.Windows.Forms.DialogResult = Windows.Forms.DialogResult.Cancel
+                Dim Res As System.Windows.Forms.DialogResult = System.Windows.Forms.DialogResult.Cancel
                 Dim ParentDialog As frmAddParentCulture
                 Try
                     ParentDialog = New frmAddParentCulture
@@ -460,7 +460,7 @@ Partial Public Class ctlToolWindow
         Try
             ' The UI culture is set before any dialog is created in this handler, so the dialogs
             ' use the add-in's configured language.
-            If Not AddInSettings.UiCulture Is Nothing Then Thread.CurrentThread.CurrentUICulture = AddInSettings.UiCulture
+            If Not AddInSettings.UiCulture Is Nothing Then System.Threading.Thread.CurrentThread.CurrentUICulture = AddInSettings.UiCulture
             If e.Button Is tbSetup Then
                 'setup
                 Try
@@ -512,7 +512,7 @@ Partial Public Class ctlToolWindow
                     MbRes = ExcelDialog.ShowExcelDialog(IsLicensed, oOutputPane, bLocked, bUpdateNeeded)
                     ' The columns and tables are rebuilt only when bUpdateNeeded comes back True.
                     ' The compare mode is cleared and the columns reloaded on every OK.
-                    If MbRes = Windows.Forms.DialogResult.OK Then
+                    If MbRes = System.Windows.Forms.DialogResult.OK Then
                         If bUpdateNeeded Then
                             StoreReinitInfo()
                             InitLanguageColumns()
@@ -626,7 +626,7 @@ Partial Public Class ctlToolWindow
                 ' Selecting the project that is already open does nothing; otherwise the old
                 ' project is closed before the new one is initialised.
                 If Not cboProjects.SelectedItem.Equals(CurrentProject) Then
-                    If Not AddInSettings.UiCulture Is Nothing Then Thread.CurrentThread.CurrentUICulture = AddInSettings.UiCulture
+                    If Not AddInSettings.UiCulture Is Nothing Then System.Threading.Thread.CurrentThread.CurrentUICulture = AddInSettings.UiCulture
 
                     If Not CurrentProject Is Nothing Then
                         ProjectClose()

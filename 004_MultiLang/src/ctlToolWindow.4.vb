@@ -548,7 +548,8 @@ Partial Public Class ctlToolWindow
         Dim InStringID As Integer
         Dim InOriginalText As String
 
-        Dim Ci As mlcontrol.MyCultureInfo
+        Dim Ci As MyCultureInfo
+        Const SourceColumn As Integer = 2, IDColumn As Integer = 1
         Dim NodeType As enumNodeType
 
 

@@ -363,7 +363,7 @@ Partial Public Class ctlToolWindow
 			' Walk backwards so that inserting or removing at i only shifts rows already visited.
 			' Index 0 is skipped because row i - 1 is read.
 			For i = .ListCount - 1 To 1 Step -1
-				If .get_ItemData(i) = enumNodeType.ntHiddenFolder Then
+				If .get_ItemData(i) = enumNodeType.ntDummyParentOfHiddenItem Then
 					' Delete "Hidden" folder if it has no hidden items
 					' and if neither the previous nor the next item
 					' is hidden.
@@ -378,11 +378,11 @@ Partial Public Class ctlToolWindow
 				Else
 					' The folder is inserted at i, above the first row of a run of level-2 rows.
 					' The folder is level 1, so the run becomes its dependents.
-					If .get_ItemLevel(i) = 2 And .get_ItemLevel(i - 1) < 2 And Not .get_ItemData(i - 1) = enumNodeType.ntHiddenFolder Then
+					If .get_ItemLevel(i) = 2 And .get_ItemLevel(i - 1) < 2 And Not .get_ItemData(i - 1) = enumNodeType.ntDummyParentOfHiddenItem Then
 						' Add "Hidden" folder if the item above is a root node
 						' and the item below has no iLevel = 2
 						j = .InsertItem(i, MLString.ml_string(243, "Hidden"))
-						.set_ItemData(j, enumNodeType.ntHiddenFolder)
+						.set_ItemData(j, enumNodeType.ntDummyParentOfHiddenItem)
 						.set_ItemLevel(j, 1)
 						.Collapse(j, False)
 						If i <= currentSelection Then currentSelection += 1

@@ -135,7 +135,7 @@ Private Sub AddPropertyNodes(ByVal ControlNameDot As String, ByVal ParentIndex A
 						ElseIf PropertyType Is GetType(System.String()) Then
 							NodeIndex = .InsertItem(NodeIndex + 1, SimpleName)
 							.ItemLevel(NodeIndex) = CShort(ItemLevel + 1)
-							.ItemData(NodeIndex) = enumNodeType.ntStringArray
+							.ItemData(NodeIndex) = enumNodeType.ntStringArrayObject
 							.ItemDataString(NodeIndex) = SortKeyPrefix & SimpleName
 							NewCtrlInfo = modGlobal.ControlsInfoArray.AddNewForIndex(NodeIndex)
 							With NewCtrlInfo
@@ -292,7 +292,7 @@ Private Sub AddPropertyNodes(ByVal ControlNameDot As String, ByVal ParentIndex A
 											NodeIndex = ParentIndex + .DependentCount(ParentIndex, 1)
 											NodeIndex = .InsertItem(NodeIndex + 1, ctrlPropKey)
 											.ItemLevel(NodeIndex) = CShort(ItemLevel + 1)
-											.ItemData(NodeIndex) = enumNodeType.ntPropertyCollection
+											.ItemData(NodeIndex) = enumNodeType.ntChildObject
 											' Padding the index to four digits keeps string
 											' sorting in numeric order: "Tools(0002)" sorts before
 											' "Tools(0010)".
@@ -365,7 +365,7 @@ Private Sub AddPropertyNodes(ByVal ControlNameDot As String, ByVal ParentIndex A
 									NodeIndex = ParentIndex + .DependentCount(ParentIndex, 1)
 									NodeIndex = .InsertItem(NodeIndex + 1, SimpleName)
 									.ItemLevel(NodeIndex) = CShort(ItemLevel + 1)
-									.ItemData(NodeIndex) = enumNodeType.ntPropertyCollection
+									.ItemData(NodeIndex) = enumNodeType.ntChildObject
 									.ItemDataString(NodeIndex) = SortKeyPrefix & SimpleName
 									AddPropertyNodes(ResourceName & ".", NodeIndex, PropValue, CompName, ShortNameDotWithIndex & ".", SortKeyPrefix, CompilerName & ".")
 									If .DependentCount(NodeIndex, 1) = 0 Then
@@ -461,7 +461,7 @@ Private Function GetComponentTypeNode(ByVal Stree As AxSftTree.AxSftTree, ByVal 
 		End If
 		If NodeIndex = -1 Then
 			NodeIndex = .AddItem(RootName)
-			.ItemData(NodeIndex) = enumNodeType.ntRoot
+			.ItemData(NodeIndex) = enumNodeType.ntRootComponent
 			.ItemDataString(NodeIndex) = RootName
 		End If
 	End With

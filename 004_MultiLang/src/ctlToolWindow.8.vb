@@ -159,6 +159,10 @@ Partial Public Class ctlToolWindow
         oOutputPane.OutputString(Msg & vbCrLf)
     End Sub
 
+    Private Sub StatusOut(ByVal Msg As String)
+        If AddInSettings.ShowDebugMessages Then oOutputPane.OutputString(Msg)
+    End Sub
+
     Private Sub ResizeOrLayout()
         Dim Tabindex As Integer
         Dim Pt As Point

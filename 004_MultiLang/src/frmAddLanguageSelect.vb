@@ -572,7 +572,7 @@ Public Class frmAddLanguageSelect
 		Dim FileName As String
 		Dim FullFileName As String
 		Dim pit As ProjectItem
-		Dim res As Windows.Forms.DialogResult
+		Dim res As System.Windows.Forms.DialogResult
 
 
 		FileName = Path.GetFileName(TemplName)
@@ -581,9 +581,9 @@ Public Class frmAddLanguageSelect
 		If pit Is Nothing Then
 			If File.Exists(FullFileName) Then
                 res = clsMessage.ShowMessage(FileName & MLString.ml_string(233, " already exists in your project directory.") & vbCrLf & MLString.ml_string(234, "Do you want to use this file?"), MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
-				If res = Windows.Forms.DialogResult.Yes Then
+				If res = System.Windows.Forms.DialogResult.Yes Then
 					pit = Pits.AddFromFile(FullFileName)
-				ElseIf res = Windows.Forms.DialogResult.No Then
+				ElseIf res = System.Windows.Forms.DialogResult.No Then
 					File.Delete(FullFileName)
 					pit = Pits.AddFromTemplate(TemplName, FileName)
 				End If

@@ -391,6 +391,20 @@ Partial Public Class frmExcel
         End Try
     End Sub
 
+    Private Sub btUseProjectName_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btUseProjectName.Click
+        cboWorksheet.Text = CurrentProject.Project.Name
+        btNext.Enabled = OkToGotoNextStep()
+    End Sub
+
+    Private Sub txtFilename_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFilename.TextChanged, cboWorksheet.TextChanged
+        btNext.Enabled = OkToGotoNextStep()
+    End Sub
+
+    Private Sub ml_UpdateControls()
+        optExport_CheckedChanged(Nothing, Nothing)
+        optImport_CheckedChanged(Nothing, Nothing)
+    End Sub
+
     Private Sub btBrowse_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btBrowse.Click
         Try
 

@@ -7,6 +7,13 @@ Imports Microsoft.VisualBasic.ControlChars
 Partial Public Class frmExcel
 	Inherits System.Windows.Forms.Form
 
+	Private Enum enumSteps
+		stepDirection
+		stepFile
+		stepWorksheet
+		stepLanguages
+		stepProgress
+	End Enum
 	Private CurrentStep As enumSteps
 	Private Response As System.Windows.Forms.DialogResult
 	Private mIsLicensed As Boolean

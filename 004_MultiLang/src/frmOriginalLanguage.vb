@@ -35,12 +35,12 @@ Public Class frmOriginalLanguage
     End Function
 
     Private Sub LangList_CultureChanged(ByVal sender As _
-        MultiLang.ctlLanguageList2, ByVal e As System.EventArgs)
+        MultiLang.ctlLanguageList2, ByVal e As System.EventArgs) Handles LangList.CultureChanged
         ' OK is usable only while a culture is selected.
         btOk.Enabled = (LangList.SelectedCulture IsNot Nothing)
     End Sub
 
-    Private Sub LangList_DoubleClick(ByVal sender As MultiLang.ctlLanguageList2, ByVal e As System.EventArgs)
+    Private Sub LangList_DoubleClick(ByVal sender As MultiLang.ctlLanguageList2, ByVal e As System.EventArgs) Handles LangList.DoubleClick
         Response = DialogResult.OK
         Me.Close()
     End Sub

@@ -82,7 +82,7 @@ Public Class frmSelectDifferentString
 ErrHandler: 
 		
         Dim frmErr As New frmError
-        frmErr.ShowError(Err_Renamed, "Unhandled error")
+        frmErr.ShowError(Err.GetException(), "Unhandled error")
     End Function
 
     Private Sub stStrings_DblClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles stStrings.DblClick

@@ -70,7 +70,7 @@ Public Class frmSelectProject
 
         If lstProjects.Items.Count = 0 Then
             'There are no projects
-            Return Windows.Forms.DialogResult.Cancel
+            Return System.Windows.Forms.DialogResult.Cancel
 
         Else
             ' This guarantees a selection, so OK never returns with SelectedProject empty.
@@ -84,7 +84,7 @@ Public Class frmSelectProject
     Private Sub lstProjects_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lstProjects.DoubleClick
 
         If lstProjects.SelectedItem IsNot Nothing Then
-            Me.DialogResult = Windows.Forms.DialogResult.OK
+            Me.DialogResult = System.Windows.Forms.DialogResult.OK
             Me.Close()
         End If
 

@@ -75,6 +75,7 @@ Public Enum enumNodeType
     ntStringArrayElementDisabled
     ntRootComponent
     ntDummyParentOfHiddenItem
+    ntSourceCodeString
 End Enum
 
 ''' <summary>
@@ -94,6 +95,32 @@ Public Enum enumSourceColumns
     scLocation
     scId
     scText
+End Enum
+
+Public Enum eColumnsControls
+    colControl = 0
+    colUseString = 0
+    colControlType = 1
+    colStringID = 2
+    colCurrentText = 3
+End Enum
+
+Public Enum eColumnsSource
+    colSource = 0
+    colUseString = 0
+    colStringID = 1
+    colCurrentText = 2
+    coColFirstLang = 3
+End Enum
+
+Public Enum enumOtherColumns
+    ocSourceCurrentValue = 2
+    ocControlsId = 2
+    ocControlsCurrentValue = 3
+End Enum
+
+Public Enum enumSftTreeLevels
+    stLevelAllDependents = 1
 End Enum
 
 ''' <summary>
