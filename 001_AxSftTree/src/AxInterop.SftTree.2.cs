@@ -4,7 +4,7 @@ namespace AxSftTree
     using System.Drawing;
     using System.Windows.Forms;
 
-    public partial class AxSftTree : AxHost
+    public partial class AxSftTree : AxSftTreeIndexed
     {
         /// <summary>
         /// Each member below first checks that the underlying control object exists. It is null

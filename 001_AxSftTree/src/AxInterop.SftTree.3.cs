@@ -5,7 +5,7 @@ namespace AxSftTree
     using System.Windows.Forms;
     using System.Drawing;
 
-    public partial class AxSftTree : System.Windows.Forms.AxHost
+    public partial class AxSftTree : AxSftTreeIndexed
     {
         /// <summary>
         /// Every wrapper in this class follows one pattern. It forwards to the control when ocx is
@@ -325,7 +325,7 @@ namespace AxSftTree
         /// Returns the control's bool result unchanged. sortType selects the comparison the control
         /// uses.
         /// </summary>
-        public virtual bool SortDependents(int index, short colNum, SftTree.SftTreeSortTypeConstants sortType)
+        public virtual bool SortDependents(int index, short colNum, SftTree.SftTreeSortTypeConstants sortType = SftTree.SftTreeSortTypeConstants.sortSftTreeAscending)
         {
             if ((this.ocx != null))
             {

@@ -7,7 +7,7 @@ namespace AxSftTree {
     using stdole;
     
     
-    public partial class AxSftTree : AxHost {
+    public partial class AxSftTree : AxSftTreeIndexed {
         
         /// <summary>
         /// DesignerSerializationVisibility.Hidden keeps the Windows Forms designer from writing

@@ -1,6 +1,6 @@
 namespace AxSftTree
 {
-    public partial class AxSftTree : System.Windows.Forms.AxHost
+    public partial class AxSftTree : AxSftTreeIndexed
     {
         /// <summary>
         /// Hidden serialization means the designer writes no code for this property into

@@ -7,7 +7,7 @@ using System.Windows.Forms.Design;
 
 namespace AxSftTree
 {
-    public partial class AxSftTree : AxHost
+    public partial class AxSftTree : AxSftTreeIndexed
     {
         /// <summary>
         /// The control stores colours as unsigned 32-bit OLE colour values. Every Color property in

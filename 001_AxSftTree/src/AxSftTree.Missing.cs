@@ -6,7 +6,7 @@ namespace AxSftTree
 
     // CLSID inferred from the control's interface GUIDs (_DSftTree 6ABB9001, _DSftTreeEvents 6ABB9002).
     [AxHost.Clsid("{6ABB9003-48F8-11CF-AC42-0040332ED4E5}")]
-    public partial class AxSftTree : AxHost
+    public partial class AxSftTree : AxSftTreeIndexed
     {
         private SftTree._DSftTree ocx;
         private AxSftTreeEventMulticaster eventMulticaster;

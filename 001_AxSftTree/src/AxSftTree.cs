@@ -4,7 +4,7 @@ namespace AxSftTree
 {
 
 
-    public  partial class AxSftTree : System.Windows.Forms.AxHost
+    public  partial class AxSftTree : AxSftTreeIndexed
     {
         public event _DSftTreeEvents_CEKeyUpEventHandler CEKeyUp
         {

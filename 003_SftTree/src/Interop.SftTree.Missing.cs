@@ -239,5 +239,8 @@ namespace SftTree
         [DispId(-501)] [ComAliasName("stdole.OLE_COLOR")] uint BackColor { get; set; }
         [DispId(-504)] short BorderStyle { get; set; }
         [DispId(-513)] [ComAliasName("stdole.OLE_COLOR")] uint ForeColor { get; set; }
+        [DispId(1)] int ListCount { get; }
+        [DispId(2)] int ListIndex { get; set; }
+        [DispId(3)] short Columns { get; set; }
     }
 }
