@@ -101,6 +101,7 @@ Partial Public Class frmError
         Try
             m = New MailMessage()
             m.To = "errors@addin-support.example"
+            m.From = m.To
             m.Subject = "Error in Multi-Language Add-In for Visual Studio.NET"
             m.Body = ReportString()
             ' Any sending failure falls to the catch, which tells the user to save a report file
