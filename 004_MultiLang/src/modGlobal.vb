@@ -41,14 +41,27 @@ Module modGlobal
         Sub New()
             MyBase.New("")
         End Sub
+        ' Under Mono AxHost's conversions throw NotImplementedException; the stand-ins of stubs/SftTreeControl take their place.
         Public Shared Function ToOLEPic(ByVal i As System.Drawing.Image) As stdole.StdPicture
-            Return System.Windows.Forms.AxHost.GetIPictureDispFromPicture(i)
+            Try
+                Return System.Windows.Forms.AxHost.GetIPictureDispFromPicture(i)
+            Catch ex As NotImplementedException
+                Return New SftTreeControl.OlePicture(i)
+            End Try
         End Function
         Public Shared Function ToOLEFont(ByVal f As System.Drawing.Font) As stdole.StdFont
-            Return System.Windows.Forms.AxHost.GetIFontFromFont(f)
+            Try
+                Return System.Windows.Forms.AxHost.GetIFontFromFont(f)
+            Catch ex As NotImplementedException
+                Return New SftTreeControl.OleFont(f)
+            End Try
         End Function
         Public Shared Function ToOleColor(ByVal c As System.Drawing.Color) As UInteger
-            Return System.Windows.Forms.AxHost.GetOleColorFromColor(c)
+            Try
+                Return System.Windows.Forms.AxHost.GetOleColorFromColor(c)
+            Catch ex As NotImplementedException
+                Return CUInt(ColorTranslator.ToOle(c) And &HFFFFFFFFL)
+            End Try
         End Function
     End Class
     Public AddInToolWindow As EnvDTE.Window

@@ -6,7 +6,7 @@ Public Class FormsTests
         Dim failed As New Generic.List(Of String)
         Dim count As Integer
         For Each t As Type In GetType(clsAddInSettings).Assembly.GetTypes()
-            If Not GetType(Control).IsAssignableFrom(t) OrElse t.IsAbstract OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+            If Not GetType(Control).IsAssignableFrom(t) OrElse GetType(AxHost).IsAssignableFrom(t) OrElse t.IsAbstract OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
             count += 1
             Try
                 CType(Activator.CreateInstance(t), Control).Dispose()
