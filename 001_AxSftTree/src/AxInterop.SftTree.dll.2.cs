@@ -821,7 +821,7 @@ namespace AxSftTree
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ItemEditFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertyGet);
                 }
-                return System.Windows.Forms.AxHost.GetFontFromIFont(ocx.ItemEditFont);
+                return GetFontFromIFont(ocx.ItemEditFont);
             }
             set
             {
@@ -829,7 +829,7 @@ namespace AxSftTree
                 {
                     throw new System.Windows.Forms.AxHost.InvalidActiveXStateException("ItemEditFont", System.Windows.Forms.AxHost.ActiveXInvokeKind.PropertySet);
                 }
-                ocx.ItemEditFont = (stdole.StdFont)System.Windows.Forms.AxHost.GetIFontFromFont(value);
+                ocx.ItemEditFont = (stdole.StdFont)GetIFontFromFont(value);
             }
         }
         /// <summary>

@@ -1,7 +1,10 @@
 namespace AxSftTree
 {
     using System;
+    using System.Reflection;
+    using System.Reflection.Emit;
     using System.Runtime.CompilerServices;
+    using System.Runtime.InteropServices.ComTypes;
     using System.Windows.Forms;
 
     // CLSID inferred from the control's interface GUIDs (_DSftTree 6ABB9001, _DSftTreeEvents 6ABB9002).
@@ -12,7 +15,90 @@ namespace AxSftTree
         private AxSftTreeEventMulticaster eventMulticaster;
         private AxHost.ConnectionPointCookie cookie;
 
-        public AxSftTree() : base("6ABB9003-48F8-11CF-AC42-0040332ED4E5") { }
+        private Control standIn;
+
+        public AxSftTree() : base("6ABB9003-48F8-11CF-AC42-0040332ED4E5")
+        {
+            // Mono's AxHost makes no ActiveX control: host the stand-in tree-grid (stubs/SftTreeControl) and join its events.
+            if (Type.GetType("Mono.Runtime") == null) return;
+            var tree = new SftTreeControl.SftTreeControl { Dock = DockStyle.Fill };
+            this.standIn = tree;
+            this.Controls.Add(tree);
+            this.ocx = tree.Ocx;
+            this.eventMulticaster = new AxSftTreeEventMulticaster(this);
+            Guid iid = typeof(SftTree._DSftTreeEvents).GUID;
+            IConnectionPoint point;
+            int sinkCookie;
+            ((IConnectionPointContainer)tree).FindConnectionPoint(ref iid, out point);
+            point.Advise(this.eventMulticaster, out sinkCookie);
+        }
+
+        // Mono's AxHost throws in these; around the stand-in they run Control's own code.
+        protected override void CreateHandle() { if (standIn == null) base.CreateHandle(); else ControlCode.CreateHandle(this); }
+        protected override void OnHandleCreated(EventArgs e) { if (standIn == null) base.OnHandleCreated(e); else ControlCode.OnHandleCreated(this, e); }
+        protected override void OnLostFocus(EventArgs e) { if (standIn == null) base.OnLostFocus(e); else ControlCode.OnLostFocus(this, e); }
+        protected override void SetVisibleCore(bool value) { if (standIn == null) base.SetVisibleCore(value); else ControlCode.SetVisibleCore(this, value); }
+        protected override bool IsInputChar(char charCode) { return standIn == null ? base.IsInputChar(charCode) : ControlCode.IsInputChar(this, charCode); }
+        protected override bool ProcessMnemonic(char charCode) { return standIn == null ? base.ProcessMnemonic(charCode) : ControlCode.ProcessMnemonic(this, charCode); }
+        public override bool PreProcessMessage(ref Message msg) { return standIn == null ? base.PreProcessMessage(ref msg) : ControlCode.PreProcessMessage(this, ref msg); }
+        protected override void WndProc(ref Message m) { if (standIn == null) base.WndProc(ref m); else ControlCode.WndProc(this, ref m); }
+        protected override void OnGotFocus(EventArgs e) { base.OnGotFocus(e); if (standIn != null) standIn.Focus(); }
+
+        // Mono's AxHost throws on ContainingControl, which the forms' designer code sets.
+        private ContainerControl containingControl;
+        public new ContainerControl ContainingControl
+        {
+            get { return standIn == null ? base.ContainingControl : containingControl; }
+            set { if (standIn == null) base.ContainingControl = value; else containingControl = value; }
+        }
+
+        // Mono's AxHost throws in PropsValid and the OLE conversions; these stand in for them with the stand-in's fonts and pictures.
+        private new bool PropsValid() { return standIn == null && base.PropsValid(); }
+        private static new System.Drawing.Font GetFontFromIFont(object font)
+        {
+            SftTreeControl.OleFont ole = font as SftTreeControl.OleFont;
+            return ole != null ? ole.Font : font == null ? null : AxHost.GetFontFromIFont(font);
+        }
+        private static new object GetIFontFromFont(System.Drawing.Font font)
+        {
+            try { return font == null ? null : AxHost.GetIFontFromFont(font); }
+            catch (NotImplementedException) { return new SftTreeControl.OleFont(font); }
+        }
+        private static new System.Drawing.Image GetPictureFromIPicture(object picture)
+        {
+            SftTreeControl.OlePicture ole = picture as SftTreeControl.OlePicture;
+            return ole != null ? ole.Image : picture == null ? null : AxHost.GetPictureFromIPicture(picture);
+        }
+
+        private delegate void MessageCode(Control c, ref Message m);
+        private delegate bool MessageTest(Control c, ref Message m);
+
+        // Control's implementations of the methods above, called without virtual dispatch (past AxHost's overrides).
+        private static class ControlCode
+        {
+            internal static readonly Action<Control> CreateHandle = Make<Action<Control>>("CreateHandle");
+            internal static readonly Action<Control, EventArgs> OnHandleCreated = Make<Action<Control, EventArgs>>("OnHandleCreated", typeof(EventArgs));
+            internal static readonly Action<Control, EventArgs> OnLostFocus = Make<Action<Control, EventArgs>>("OnLostFocus", typeof(EventArgs));
+            internal static readonly Action<Control, bool> SetVisibleCore = Make<Action<Control, bool>>("SetVisibleCore", typeof(bool));
+            internal static readonly Func<Control, char, bool> IsInputChar = Make<Func<Control, char, bool>>("IsInputChar", typeof(char));
+            internal static readonly Func<Control, char, bool> ProcessMnemonic = Make<Func<Control, char, bool>>("ProcessMnemonic", typeof(char));
+            internal static readonly MessageTest PreProcessMessage = Make<MessageTest>("PreProcessMessage", typeof(Message).MakeByRefType());
+            internal static readonly MessageCode WndProc = Make<MessageCode>("WndProc", typeof(Message).MakeByRefType());
+
+            private static T Make<T>(string name, params Type[] args) where T : class
+            {
+                MethodInfo method = typeof(Control).GetMethod(name, BindingFlags.Instance | BindingFlags.Public | BindingFlags.NonPublic, null, args, null);
+                Type[] all = new Type[args.Length + 1];
+                all[0] = typeof(Control);
+                args.CopyTo(all, 1);
+                DynamicMethod code = new DynamicMethod(name, method.ReturnType, all, typeof(Control), true);
+                ILGenerator il = code.GetILGenerator();
+                for (int i = 0; i < all.Length; i++) il.Emit(OpCodes.Ldarg, i);
+                il.Emit(OpCodes.Call, method);
+                il.Emit(OpCodes.Ret);
+                return code.CreateDelegate(typeof(T)) as T;
+            }
+        }
 
         private _DSftTreeEvents_VirtualItemEventHandler a;
         private _DSftTreeEvents_TopChangeEventHandler b;

@@ -36,7 +36,7 @@ namespace Excel
         internal Workbook(IWorkbook wb, string path) { Wb = wb; this.path = path; }
 
         public Sheets Worksheets { get { return new Sheets(this); } }
-        public Worksheet ActiveSheet { get { return new Worksheet(this, Wb.GetSheetAt(Wb.ActiveSheetIndex)); } }
+        public Worksheet ActiveSheet { get { return new Worksheet(Wb.GetSheetAt(Wb.ActiveSheetIndex)); } }
         public void SaveAs(string path) { this.path = path; Save(); }
         public void Save() { using (var f = File.Create(path)) Wb.Write(f); }
         public void Close(bool saveChanges) { if (saveChanges) Save(); }
@@ -52,7 +52,7 @@ namespace Excel
             var wb = book.Wb;
             int i = index is string ? wb.GetSheetIndex((string)index) : Convert.ToInt32(index) - 1;
             if (i < 0 || i >= wb.NumberOfSheets) throw new COMException("Invalid index.", unchecked((int)0x8002000B));
-            return new Worksheet(book, wb.GetSheetAt(i));
+            return new Worksheet(wb.GetSheetAt(i));
         }
 
         // a new sheet before the active one, which it becomes
@@ -66,19 +66,19 @@ namespace Excel
             wb.SetSheetOrder(sheet.SheetName, at);
             wb.SetActiveSheet(at);
             wb.SetSelectedTab(at);
-            return new Worksheet(book, sheet);
+            return new Worksheet(sheet);
         }
 
         public IEnumerator GetEnumerator()
         {
-            for (int i = 0; i < book.Wb.NumberOfSheets; i++) yield return new Worksheet(book, book.Wb.GetSheetAt(i));
+            for (int i = 0; i < book.Wb.NumberOfSheets; i++) yield return new Worksheet(book.Wb.GetSheetAt(i));
         }
     }
 
     public class Worksheet
     {
         internal readonly ISheet Sheet;
-        internal Worksheet(Workbook book, ISheet sheet) { Sheet = sheet; }
+        internal Worksheet(ISheet sheet) { Sheet = sheet; }
 
         public string Name
         {
