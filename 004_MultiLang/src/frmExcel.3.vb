@@ -131,7 +131,7 @@ Partial Public Class frmExcel
                                     .Value = .Value + 1
                                 End With
                                 'check we haven't exceeded the 50 string limit for the unlicensed version
-                                If (Not mIsLicensed And ImportedCount > 50) Then
+                                If (Not mIsLicensed And ImportedCount >= 50) Then
                                     spProgress.Text = MLString.ml_string(336, "Limited to 50 strings in the unlicensed version")
                                     ' This jumps past the "Import complete" text so the limit
                                     ' message stays visible. The Finally block still restores the

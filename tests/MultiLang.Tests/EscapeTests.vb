@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Class EscapeTests
     <Fact>
     Public Sub UnEscapeCS_TurnsEscapesIntoCharacters()

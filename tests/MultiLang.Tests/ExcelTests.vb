@@ -155,7 +155,7 @@ Public Class ExcelTests
         wb.Close(False)
 
         Assert.Equal("Limited to 50 strings in the unlicensed version", Wizard(True, False, used).spProgress.Text)
-        Assert.InRange(Texts(1031).Count, 50, 51)
+        Assert.Equal(50, Texts(1031).Count)
         Assert.Equal("Import complete", Wizard(True, True, used).spProgress.Text)
         Assert.Equal(60, Texts(1031).Count)
     End Sub
