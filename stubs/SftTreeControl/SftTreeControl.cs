@@ -204,7 +204,7 @@ namespace SftTreeControl
         public void set_ColumnText(short ColNum, string p1) => Col(ColNum).Text = p1 ?? "";
         public void set_ColumnWidth(short ColNum, float p1) => Col(ColNum).Width = p1;
         public void set_ColumnMinWidth(short ColNum, float p1) => Col(ColNum).MinWidth = p1;
-        public SftTreeColumnStyleConstants get_ColumnStyle(short ColNum) => cols[ColNum].Style;
+        public SftTreeColumnStyleConstants get_ColumnStyle(short ColNum) => Col(ColNum).Style;
         public void set_ColumnStyle(short ColNum, SftTreeColumnStyleConstants p1) => Col(ColNum).Style = p1;
         public void set_ColumnPicture(short ColNum, StdPicture p1) => Col(ColNum).Pic = p1;
         public void set_ColumnPictureH(short ColNum, int p1) => Col(ColNum).Pic = p1 == 0 ? null : throw new NotSupportedException();

@@ -1,11 +1,7 @@
 Imports System.IO
 Imports System.Linq
-Imports System.Text.RegularExpressions
 Imports Microsoft.Win32
 Imports VsHost
-
-' The windows of these tests share one UI thread's state: no test runs beside them.
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
 ''' The add-in as Visual Studio runs it: the stand-in host (stubs/VsHost) opens a copy of a test
@@ -24,13 +20,15 @@ Public Class HostTests
     Private Dir As String
 
     Private Sub Start(ByVal name As String)
-        ' The user's settings as Setup saves them: the template files shipped beside the add-in.
+        ' The user's settings as Setup saves them: the template files shipped beside the add-in, the
+        ' language and project dialogs shown.
         Dim key As RegistryKey = Registry.CurrentUser.CreateSubKey(SettingsKey)
         For Each n As String In key.GetValueNames() : Saved(n) = key.GetValue(n) : Next
         Dim tpl As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates")
         key.SetValue("PdbTemplate", Path.Combine(tpl, "MultiLang.mdb"))
         key.SetValue("VB_MlStringTemplate", Path.Combine(tpl, "MlString.vb"))
         key.SetValue("CS_MlStringTemplate", Path.Combine(tpl, "MlString.cs"))
+        key.SetValue("UiLanguageMode", 2) : key.SetValue("ShowSelectDialog", 1) : key.SetValue("PropertiesDglForNewProjects", 0)
         Dir = Path.Combine(Path.GetTempPath(), "HostTests_" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dir)
         For Each f As String In Directory.GetFiles(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "data", name))
@@ -71,8 +69,10 @@ Public Class HostTests
         Next
     End Sub
 
-    ''' <summary>Tools menu, Multi-Language Add-In: the add-in asks for the project (answered OK) and opens it.</summary>
+    ''' <summary>Tools menu, Multi-Language Add-In: the add-in asks for the project (answered OK) and
+    ''' opens it; the dialogs are recorded from here on.</summary>
     Private Sub SelectProject()
+        Seen.Clear()
         Dim tools As ToolStripMenuItem = Main.MainMenuStrip.Items.Cast(Of ToolStripMenuItem)().First(Function(m) m.Text = "&Tools")
         tools.DropDownItems.Cast(Of ToolStripItem)().First(Function(i) i.Text = "Multi-Language Add-In").PerformClick()
     End Sub
@@ -103,14 +103,14 @@ Public Class HostTests
     End Sub
 
     <Theory, InlineData("VbApp", "MlString.vb"), InlineData("CsApp", "MlString.cs")>
-    Public Sub SelectingProject_CreatesDatabase_AndAddsMlString(ByVal name As String, ByVal module As String)
+    Public Sub SelectingProject_CreatesDatabase_AndAddsMlString(ByVal name As String, ByVal mlModule As String)
         Start(name)
         SelectProject()
         Dim items As EnvDTE.ProjectItems = CType(D.P, EnvDTE.DTE).Solution.Projects.Item(1).ProjectItems
         Assert.True(File.Exists(Path.Combine(Dir, name & "_ml.mdb")))
         Assert.Equal(Path.Combine(Dir, name & "_ml.mdb"), items.Item(name & "_ml.mdb").FileNames(0))
-        Assert.Equal(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates", module)), File.ReadAllText(Path.Combine(Dir, module)))
-        Assert.NotNull(items.Item(module).FileCodeModel)
+        Assert.Equal(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Templates", mlModule)), File.ReadAllText(Path.Combine(Dir, mlModule)))
+        Assert.NotNull(items.Item(mlModule).FileCodeModel)
         Assert.DoesNotContain("frmError", Seen)
     End Sub
 
@@ -126,7 +126,7 @@ Public Class HostTests
     End Sub
 
     <Theory, InlineData("VbApp", "Module1.vb", "ml_string\(\d+,""Greetings""\)"), InlineData("CsApp", "Program.cs", "ml\.ml_string\(\d+, ""Greetings""\)")>
-    Public Sub MarkingAString_RewritesItAsAnMlStringCall(ByVal name As String, ByVal file As String, ByVal call As String)
+    Public Sub MarkingAString_RewritesItAsAnMlStringCall(ByVal name As String, ByVal codeFile As String, ByVal pattern As String)
         Start(name)
         SelectProject()
         Tool.stSource.ListIndex = Array.IndexOf(SourceTexts(), "Greetings")
@@ -134,7 +134,7 @@ Public Class HostTests
         Dim grid As Control = Tool.stSource.Controls(0)
         grid.GetType().GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {New KeyEventArgs(Keys.Space)})
         CType(D.P, EnvDTE.DTE).ExecuteCommand("File.SaveAll")
-        Assert.Matches(call, IO.File.ReadAllText(Path.Combine(Dir, file)))
+        Assert.Matches(pattern, File.ReadAllText(Path.Combine(Dir, codeFile)))
         Assert.DoesNotContain("frmError", Seen)
     End Sub
 End Class
