@@ -16,7 +16,7 @@ namespace VsHost
         public string ClassName;
         public Type BaseType;
         readonly bool vb;
-        readonly string text;
+        string text;
         int bodyStart, bodyEnd;
         IDesignerHost host;
         IDictionary<string, object> res;
@@ -31,6 +31,11 @@ namespace VsHost
             var b = Regex.Match(all, vb ? @"(?im)^\s*Inherits\s+([\w.]+)" : @"\bclass\s+\w+\s*:\s*([\w.]+)").Groups[1].Value;
             BaseType = FindType(b);
             if (BaseType == null || !typeof(Control).IsAssignableFrom(BaseType)) BaseType = b.EndsWith("Form") ? typeof(Form) : typeof(UserControl);
+            FindBody();
+        }
+
+        void FindBody()
+        {
             var m = Regex.Match(text, vb ? @"Sub\s+InitializeComponent\s*\(\s*\)[^\n]*\n" : @"void\s+InitializeComponent\s*\(\s*\)\s*\{", RegexOptions.IgnoreCase);
             if (!m.Success) { bodyStart = bodyEnd = 0; return; }
             bodyStart = m.Index + m.Length;
@@ -47,7 +52,7 @@ namespace VsHost
         public void Run(IDesignerHost host, IDictionary<string, object> invariantResources)
         {
             this.host = host; res = invariantResources;
-            host.Container.Add((IComponent)Activator.CreateInstance(BaseType), ClassName);
+            Create(BaseType, ClassName);
             var body = text.Substring(bodyStart, bodyEnd - bodyStart);
             var stmts = vb ? Regex.Replace(body, @"\s_\r?\n", " ").Split('\n').Select(Tokens)
                 : Split(Tokens(body));
@@ -55,11 +60,21 @@ namespace VsHost
                 try { t = s; i = 0; Exec(); } catch (Exception) { }
         }
 
+        IComponent Create(Type type, string name)
+        {
+            var c = (IComponent)Activator.CreateInstance(type);
+            var t0 = (c as Control)?.Text;
+            host.Container.Add(c, name);
+            if (c is Control k) k.Text = t0; // Mono's ControlDesigner sets Text to the name
+            return c;
+        }
+
         List<string> Tokens(string s)
         {
-            var re = vb ? @"\s*(?:'[^\n]*|(""(?:[^""]|"""")*""c?|[\d.]+(?:[eE][+-]?\d+)?[A-Za-z!#@%&]*|\[?[A-Za-z_]\w*\]?|\S))"
-                        : @"\s*(?://[^\n]*|/\*.*?\*/|(@""(?:[^""]|"""")*""|""(?:[^""\\]|\\.)*""|'(?:[^'\\]|\\.)+'|[\d.]+(?:[eE][+-]?\d+)?[A-Za-z]*|@?[A-Za-z_]\w*|::|\S))";
-            return Regex.Matches(s, re, RegexOptions.Singleline).Cast<Match>().Where(x => x.Groups[1].Success).Select(x => x.Groups[1].Value.Trim('[', ']', '@')).ToList();
+            var re = vb ? @"\s*(?:'[^\n]*|(""(?:[^""]|"""")*""c?|\d[\d.]*(?:[eE][+-]?\d+)?[A-Za-z!#@%&]*|\[?[A-Za-z_]\w*\]?|\S))"
+                        : @"\s*(?://[^\n]*|/\*.*?\*/|(@""(?:[^""]|"""")*""|""(?:[^""\\]|\\.)*""|'(?:[^'\\]|\\.)+'|\d[\d.]*(?:[eE][+-]?\d+)?[A-Za-z]*|@?[A-Za-z_]\w*|::|\S))";
+            return Regex.Matches(s, re, RegexOptions.Singleline).Cast<Match>().Where(x => x.Groups[1].Success)
+                .Select(x => Regex.Replace(x.Groups[1].Value, @"^\[(.*)\]$|^@(\w+)$", "$1$2")).ToList();
         }
         static IEnumerable<List<string>> Split(List<string> all)
         {
@@ -68,7 +83,7 @@ namespace VsHost
         }
 
         string Peek => i < t.Count ? t[i] : "";
-        bool Eat(string s) { if (string.Equals(Peek, s, vb ? StringComparison.OrdinalIgnoreCase : StringComparison.Ordinal)) { i++; return true; } return false; }
+        bool Eat(string s) { if (string.Equals(Peek, s, StringComparison.OrdinalIgnoreCase)) { i++; return true; } return false; }
         void Want(string s) { if (!Eat(s)) throw new FormatException(s); }
         bool IsMe(string s) => vb ? s.Equals("Me", StringComparison.OrdinalIgnoreCase) : s == "this";
 
@@ -77,7 +92,8 @@ namespace VsHost
             if (Eat("resources") && Eat(".") && Eat("ApplyResources"))
             {
                 Want("("); var obj = Expr(); Want(","); var name = (string)Expr() + ".";
-                foreach (var k in res.Keys.Where(k => k.StartsWith(name)).ToList()) SetPath(obj, k.Substring(name.Length), FormDesigner.Val(res[k]));
+                foreach (var k in res.Keys.Where(k => k.StartsWith(name)).ToList())
+                    try { SetPath(obj, k.Substring(name.Length), FormDesigner.Val(res[k])); } catch (Exception) { }
                 return;
             }
             if (!IsMe(Peek)) return;
@@ -89,7 +105,9 @@ namespace VsHost
             {
                 if (names.Count == 1 && TypeDescriptor.GetProperties(root)[names[0]] == null)
                 {
-                    if (Eat("new") || Eat("New")) { var type = TypeName(); if (typeof(IComponent).IsAssignableFrom(type)) { fields[names[0]] = host.CreateComponent(type, names[0]); return; } i--; i -= 1; while (!string.Equals(Peek, "new", StringComparison.OrdinalIgnoreCase)) i--; }
+                    int at = i;
+                    if (Eat("new")) { var type = TypeName(); if (typeof(IComponent).IsAssignableFrom(type)) { fields[names[0]] = Create(type, names[0]); return; } }
+                    i = at;
                     fields[names[0]] = Expr();
                     return;
                 }
@@ -160,8 +178,9 @@ namespace VsHost
         {
             var s = t[i++];
             var lo = s.ToLowerInvariant();
-            if (s[0] == '"') return vb ? (s.EndsWith("c") ? (object)s[1] : s.Substring(1, s.Length - 2).Replace("\"\"", "\""))
-                                     : t[i - 1].Length > 1 && text.Contains("@" + s) && !s.Contains("\\\"") ? s.Substring(1, s.Length - 2).Replace("\"\"", "\"") : Regex.Unescape(s.Substring(1, s.Length - 2));
+            if (s[0] == '"' && vb) return s.EndsWith("c") ? (object)s[1] : s.Substring(1, s.Length - 2).Replace("\"\"", "\"");
+            if (s.StartsWith("@\"")) return s.Substring(2, s.Length - 3).Replace("\"\"", "\"");
+            if (s[0] == '"') return Regex.Unescape(s.Substring(1, s.Length - 2));
             if (s[0] == '\'') return Regex.Unescape(s.Substring(1, s.Length - 2))[0];
             if (char.IsDigit(s[0]) || s[0] == '.') return Number(s);
             switch (lo)
@@ -189,7 +208,7 @@ namespace VsHost
                 case "(":
                     {
                         int at = i;
-                        try { var type = TypeName(); if (type != null && Eat(")") && (Peek == "(" || char.IsLetterOrDigit(Peek.FirstOrDefault()) || Peek.StartsWith("\""))) return Coerce(Unary(), type); } catch (Exception) { }
+                        try { var type = TypeName(); if (type != null && Eat(")") && (Peek == "(" || Peek == "-" || char.IsLetterOrDigit(Peek.FirstOrDefault()) || Peek.StartsWith("\""))) return Coerce(Unary(), type); } catch (Exception) { }
                         i = at; var v = Expr(); Want(")"); return v;
                     }
             }
@@ -212,7 +231,7 @@ namespace VsHost
             throw new FormatException(s);
         }
 
-        static object Number(string s)
+        object Number(string s)
         {
             var m = Regex.Match(s, @"^([\d.]+(?:[eE][+-]?\d+)?)(\w*|[!#@%&])$");
             var n = m.Groups[1].Value; var suf = m.Groups[2].Value.ToUpperInvariant();
@@ -220,7 +239,8 @@ namespace VsHost
             switch (suf)
             {
                 case "F": case "!": return float.Parse(n, ci);
-                case "R": case "#": case "D" when !Regex.IsMatch(n, @"^\d+$"): return double.Parse(n, ci);
+                case "R": case "#": return double.Parse(n, ci);
+                case "D": return vb ? (object)decimal.Parse(n, ci) : double.Parse(n, ci);
                 case "M": case "@": return decimal.Parse(n, ci);
                 case "L": case "&": return long.Parse(n, ci);
             }
@@ -231,7 +251,6 @@ namespace VsHost
         {
             var name = t[i++];
             while (Eat(".") || Eat("::")) name += "." + t[i++];
-            while (Peek == "(" && i + 1 < t.Count && t[i + 1] == ")" && !vb) i += 2;
             return FindType(name) ?? throw new TypeLoadException(name);
         }
 
@@ -269,7 +288,7 @@ namespace VsHost
                     var args = m.GetParameters().Select(p => Coerce(a[p.Position], p.ParameterType)).ToArray();
                     return m is ConstructorInfo c ? c.Invoke(args) : m.Invoke(obj, args);
                 }
-                catch (Exception e) when (e is InvalidCastException || e is ArgumentException || e is FormatException || e is OverflowException) { }
+                catch (Exception) { }
             throw new MissingMethodException(type.Name, name);
         }
 
@@ -283,8 +302,10 @@ namespace VsHost
 
         /// <summary>Writes the texts back: each "Me.X.P = ..." of a key in texts gets the text (a literal, or
         /// resources.GetString when localizable); keys changed from codeValues and without a statement get one.</summary>
-        public string Rewrite(bool localizable, IDictionary<string, object> texts, IDictionary<string, object> codeValues)
+        public string Rewrite(string current, bool localizable, IDictionary<string, object> texts, IDictionary<string, object> codeValues)
         {
+            text = current;
+            FindBody();
             if (bodyEnd == 0) return text;
             var lines = text.Substring(bodyStart, bodyEnd - bodyStart).Split('\n').ToList();
             var me = vb ? "Me" : "this";
@@ -298,7 +319,8 @@ namespace VsHost
                 var key = (m.Groups[2].Success ? m.Groups[2].Value : "$this") + "." + m.Groups[3].Value;
                 if (!m.Success || !(texts.TryGetValue(key, out var v) && v is string)) continue;
                 seen.Add(key);
-                lines[k] = Statement(m.Groups[1].Value, key, (string)v, localizable);
+                if (m.Groups[4].Value.StartsWith("resources") != localizable || !Equals(v, codeValues.TryGetValue(key, out var c0) ? c0 : null))
+                    lines[k] = Statement(m.Groups[1].Value, key, (string)v, localizable);
             }
             int at = lines.FindLastIndex(l => Regex.IsMatch(l, @"^\s*" + me + @"\.ResumeLayout\(")); if (at < 0) at = lines.Count - 1;
             var ind = Regex.Match(lines[Math.Max(0, at)], @"^\s*").Value;
@@ -307,9 +329,13 @@ namespace VsHost
                     lines.Insert(at++, Statement(ind, kv.Key, s, localizable));
             var body = string.Join("\n", lines);
             if (localizable && body.Contains("resources.GetString(") && !body.Contains("ComponentResourceManager"))
-                body = ind + (vb ? "Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(" + ClassName + "))"
+            {
+                var nl = text.Contains("\r\n") ? "\r\n" : "\n";
+                body = (vb ? "" : nl) + ind + (vb ? "Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(" + ClassName + "))"
                                  : "System.ComponentModel.ComponentResourceManager resources = new System.ComponentModel.ComponentResourceManager(typeof(" + ClassName + "));")
-                    + (text.Contains("\r\n") ? "\r\n" : "\n") + (vb ? "" : "\n") + body.TrimStart('\r', '\n');
+                    + nl + body.TrimStart('\r', '\n');
+            }
+            if (!localizable && Regex.Matches(body, @"\bresources\.").Count == 0) body = Regex.Replace(body, @"^[^\n]*\bresources\b[^\n]*ComponentResourceManager\([^\n]*\n", "", RegexOptions.Multiline);
             return text.Substring(0, bodyStart) + body + text.Substring(bodyEnd);
         }
 

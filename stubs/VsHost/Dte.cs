@@ -98,9 +98,23 @@ namespace VsHost
             Cmds.Builtin("View.ViewDesigner", () => Selected is PItem i && new[] { "Form", "UserControl", "Component" }.Contains(i.SubType), a => ((PItem)Selected).Open(Constants.vsViewKindDesigner)?.Activate());
         }
 
-        /// <summary>LATER (designer windows): ProjectItem.Open(vsViewKindDesigner) comes here; return a Win
-        /// whose Object is the IDesignerHost, with Item set and ViewKind = Constants.vsViewKindDesigner.</summary>
-        internal Win OpenDesigner(PItem item) => null;
+        /// <summary>ProjectItem.Open(vsViewKindDesigner): the form's designer window (once), whose Object is
+        /// the IDesignerHost; the form's code goes through the text buffers, new .resx files into the project.</summary>
+        internal Win OpenDesigner(PItem item)
+        {
+            var d = DocOf(BufOf(item.Full));
+            if (d.DW == null)
+            {
+                var df = Path.ChangeExtension(item.Full, ".Designer" + Path.GetExtension(item.Full));
+                d.Designer = FormDesigner.Load(item.Full, File.Exists(df) ? df : null, f => item.Kids.AddFromFile(f),
+                    f => BufOf(f).T, (f, t) => { var b = BufOf(f); b.Set(0, b.T.Length, t, null); b.Save(); });
+                d.DW = new Win(this, item.Name + " [Design]", "{7651A702-06E5-11D1-8EBD-00A0C90F26EA}", d.Designer.Host) { Doc = d, Item = item, ViewKind = Constants.vsViewKindDesigner, Kind = "Document" };
+                WinList.Add(d.DW);
+                if (!Docs.L.Contains(d)) Docs.L.Add(d);
+                d.DW.Visible = true;
+            }
+            return d.DW;
+        }
 
         internal Buf BufOf(string path)
         {
@@ -128,7 +142,8 @@ namespace VsHost
 
         internal void CloseWin(Win w)
         {
-            if (w.Doc != null) { Docs.L.Remove(w.Doc); w.Doc.W = null; if (lastDoc == w.Doc) lastDoc = Docs.L.LastOrDefault(); }
+            if (w.Doc != null && w == w.Doc.DW) w.Doc.DW = null;
+            else if (w.Doc != null) { Docs.L.Remove(w.Doc); w.Doc.W = null; if (lastDoc == w.Doc) lastDoc = Docs.L.LastOrDefault(); }
             WinList.Remove(w);
             w.Visible = false;
             if (Active == w) Active = Hier.Window;
@@ -233,7 +248,8 @@ namespace VsHost
     {
         internal readonly Dte D;
         internal readonly Buf B;
-        internal Win W;
+        internal Win W, DW;
+        internal FormDesigner Designer;
         public Doc(Dte d, Buf b) : base(typeof(Document)) { D = d; B = b; }
         public string FullName => B.Path;
         public string Name => System.IO.Path.GetFileName(B.Path);
@@ -255,6 +271,7 @@ namespace VsHost
         /// <summary>Yes saves, No throws the edits away (the buffer is read again from disk).</summary>
         public void Close(vsSaveChanges save)
         {
+            if (DW != null) { Designer.Close(save == vsSaveChanges.vsSaveChangesYes); Designer = null; D.CloseWin(DW); }
             if (B.Dirty && save == vsSaveChanges.vsSaveChangesYes) B.Save();
             else if (B.Dirty && save == vsSaveChanges.vsSaveChangesNo) B.Load();
             if (W != null) D.CloseWin(W);

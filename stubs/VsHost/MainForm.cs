@@ -119,6 +119,15 @@ namespace VsHost
         /// <summary>A text editor tab: shows the buffer and its selection, and passes typing and caret moves back.</summary>
         TabPage Page(Win w)
         {
+            if (w == w.Doc.DW)
+            {
+                var dp = new TabPage(w.Caption) { Tag = w };
+                var v = w.Doc.Designer.View;
+                v.Dock = DockStyle.Fill;
+                v.Tag = (Action)(() => dp.Controls.Remove(v));
+                dp.Controls.Add(v);
+                return dp;
+            }
             var b = w.Doc.B;
             var sel = b.TextDoc.Selection;
             var page = new TabPage(w.Caption) { Tag = w };
