@@ -39,21 +39,18 @@ Public Class ctlLanguageList2
         End Get
         Set(ByVal Value As Integer)
             For Each lvi As ListViewItem In lvCultures.Items
-                If CType(lvi.Tag, Globalization.CultureInfo).LCID = Value Then
-                    lvi.Selected = True
-                    lvi.Focused = True
-                    lvi.EnsureVisible()
-                    Return
-                End If
+                lvi.Selected = (CType(lvi.Tag, Globalization.CultureInfo).LCID = Value)
+                If lvi.Selected Then lvi.EnsureVisible()
             Next
-            lvCultures.SelectedItems.Clear()
         End Set
     End Property
 
     Public ReadOnly Property SelectedCulture() As Globalization.CultureInfo
         Get
-            If lvCultures.SelectedItems.Count = 0 Then Return Nothing
-            Return CType(lvCultures.SelectedItems(0).Tag, Globalization.CultureInfo)
+            For Each lvi As ListViewItem In lvCultures.Items
+                If lvi.Selected Then Return CType(lvi.Tag, Globalization.CultureInfo)
+            Next
+            Return Nothing
         End Get
     End Property
 
@@ -70,6 +67,6 @@ Public Class ctlLanguageList2
     End Sub
 
     Private Sub lvCultures_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lvCultures.DoubleClick
-        If lvCultures.SelectedItems.Count > 0 Then RaiseEvent DoubleClick(Me, e)
+        If SelectedCulture IsNot Nothing Then RaiseEvent DoubleClick(Me, e)
     End Sub
 End Class

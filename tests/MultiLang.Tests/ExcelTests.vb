@@ -7,22 +7,11 @@ Imports System.Runtime.ExceptionServices
 Public Class ExcelTests
     Implements IDisposable
 
-    Private ReadOnly dir As String = Path.Combine(Path.GetTempPath(), "mlxl" & Guid.NewGuid().ToString("N"))
-    Private ReadOnly xls As String = Path.Combine(dir, "App.xls")
-    Private ReadOnly dte As New VsHost.Dte()
+    Private ReadOnly Db As New TestProjectDb()
+    Private ReadOnly xls As String = IO.Path.Combine(Db.Dir, "App.xls")
 
     Public Sub New()
-        If AddInSettings Is Nothing Then AddInSettings = New clsAddInSettings
-        Directory.CreateDirectory(dir)
-        File.WriteAllText(Path.Combine(dir, "App.vbproj"), "<Project Sdk=""Microsoft.NET.Sdk"" />")
-        Dim src As String = AppDomain.CurrentDomain.BaseDirectory
-        Do Until File.Exists(Path.Combine(src, "004_MultiLang/src/Templates/MultiLang.mdb"))
-            src = Path.GetDirectoryName(src.TrimEnd("/"c))
-        Loop
-        File.Copy(Path.Combine(src, "004_MultiLang/src/Templates/MultiLang.mdb"), Path.Combine(dir, "App_ml.mdb"))
-        dte.Solution.Open(Path.Combine(dir, "App.vbproj"))
-        CurrentProject = New clsProject(CType(dte.Solution.Item(1).P, EnvDTE.Project))
-        Assert.True(CurrentProject.OpenExistingDatabase())
+        Db.Open()
         CurrentProject.Languages.AddToPdb(New MyCultureInfo(New CultureInfo(1033)), CurrentProject.Pdb)
         CurrentProject.SaveAttribute("OriginalLanguage", "English", 1033)
         CurrentProject.Languages.AddToPdb(New MyCultureInfo(New CultureInfo(1031)), CurrentProject.Pdb)
@@ -30,9 +19,7 @@ Public Class ExcelTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        CurrentProject.CloseDatabase()
-        CurrentProject = Nothing
-        Directory.Delete(dir, True)
+        Db.Dispose()
     End Sub
 
     Private Shared Sub Run(frm As frmExcel, name As String, ParamArray args() As Object)
