@@ -84,7 +84,12 @@ Public Class TransparentPicture
 
       Dim objPicture As stdole.IPictureDisp = Nothing
 
-      OleLoadPictureFile(sFileName, loadResult)
+      Try
+          OleLoadPictureFile(sFileName, loadResult)
+      Catch ex As DllNotFoundException
+          ' Mono has no oleaut32: the stand-in picture of stubs/SftTreeControl takes its place, as in OLECvt.
+          loadResult = OLECvt.ToOLEPic(Image.FromStream(New MemoryStream(File.ReadAllBytes(sFileName))))
+      End Try
       objPicture = CType(loadResult, stdole.IPictureDisp)
 
       Return objPicture

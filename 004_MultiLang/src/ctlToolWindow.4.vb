@@ -559,8 +559,8 @@ Partial Public Class ctlToolWindow
 
             ' Insert component as topmost node
             Index = .InsertItem(Index + 1, ComponentName)
-            ' ItemData 0 marks a component node. Text rows carry their enumNodeType instead.
-            .ItemData(Index) = 0
+            ' The component node is marked as the scan marks it. Text rows carry their enumNodeType.
+            .ItemData(Index) = enumNodeType.ntRootComponent
             SourceInfo = SourceInfoArray.AddNewForIndex(Index)
             With SourceInfo
                 .ComponentName = ComponentName

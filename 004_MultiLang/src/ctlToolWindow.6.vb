@@ -329,7 +329,7 @@ Partial Public Class ctlToolWindow
         With stControls
             'Insert one item for this
             Index = .InsertItem(MissRoot + 1, ItemName)
-            .ItemData(Index) = enumNodeType.ntRootComponent
+            .ItemData(Index) = enumNodeType.ntComponent
             .ItemLevel(Index) = 1
             .ItemDataString(Index) = ItemName
 

@@ -41,6 +41,7 @@ namespace SftTreeControl
         bool bulk;
         int fontH;
         (int, short) tipAt = (-2, -2);
+        (int, short, short, short, short)? pressed;
         _DSftTree ocx;
 
         public SftTreeControl()
@@ -100,7 +101,7 @@ namespace SftTreeControl
         int End(int i) { int j = i + 1, l = Lvl(i); while (j < rows.Count && rows[j].Level > l) j++; return j; }
         IEnumerable<int> Children(int i) { for (int j = i + 1, e = End(i); j < e; j = End(j)) yield return j; }
         void Changed() { vis = null; if (!bulk) Invalidate(); }
-        void Forget() { if (!rows.Contains(sel)) sel = null; if (editRow != null && !rows.Contains(editRow)) EndEdit(false); Changed(); }
+        void Forget() { Changed(); if (!rows.Contains(sel)) sel = null; if (editRow != null && !rows.Contains(editRow)) EndEdit(false); }
 
         public int ListCount => rows.Count;
         public int ListIndex { get => sel == null ? -1 : rows.IndexOf(sel); set { sel = value < 0 ? null : R(value); Changed(); } }
@@ -373,14 +374,22 @@ namespace SftTreeControl
             short b = Btn(e.Button), s = Shift(ModifierKeys);
             Raise(k => k.MouseDown(b, s, e.X, e.Y));
             var (i, c, a) = Hit(e.X, e.Y);
-            if (a == 6) Raise(k => k.ItemClick(-1, c, a, b, s));
+            pressed = a == 6 || i >= 0 ? (i, c, a, b, s) : null;
             if (i < 0) return;
             sel = rows[i];
             if (a == 1 && e.Clicks == 1) rows[i].Expanded = !rows[i].Expanded;
             Changed();
+        }
+        // Click comes first, then ItemClick for the item pressed: an edit that ItemClick starts is not ended by what Click does.
+        protected override void OnMouseUp(MouseEventArgs e)
+        {
+            base.OnMouseUp(e);
+            Raise(k => k.Click());
+            if (!pressed.HasValue) return;
+            var (i, c, a, b, s) = pressed.Value;
+            pressed = null;
             Raise(k => k.ItemClick(i, c, a, b, s));
         }
-        protected override void OnMouseUp(MouseEventArgs e) { base.OnMouseUp(e); Raise(k => k.Click()); }
         protected override void OnDoubleClick(EventArgs e)
         {
             base.OnDoubleClick(e);

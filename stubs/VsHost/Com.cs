@@ -1,7 +1,8 @@
 // Stand-in for Visual Studio's automation objects (EnvDTE, VSLangProj): the plumbing. Every object
 // the add-in sees is a Node's P, a transparent proxy that implements the node's EnvDTE interfaces and
 // calls the node's public member of the same name (properties as get_X/set_X); members the add-in
-// never calls are not written and throw NotSupportedException.
+// never calls are not written and throw NotSupportedException. The proxy's type is the node's class, so
+// late-bound calls (IDispatch in Visual Studio) find those members too.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -13,7 +14,7 @@ using System.Runtime.Remoting.Proxies;
 
 namespace VsHost
 {
-    public abstract class Node
+    public abstract class Node : MarshalByRefObject
     {
         readonly Type[] ifs;
         object p;
@@ -46,7 +47,7 @@ namespace VsHost
         static readonly Dictionary<(Type, string, int), MethodInfo> cache = new Dictionary<(Type, string, int), MethodInfo>();
         internal readonly Node Target;
         readonly Type[] ifs;
-        public Com(Node target, Type[] ifs) : base(ifs[0]) { Target = target; this.ifs = ifs; }
+        public Com(Node target, Type[] ifs) : base(target.GetType()) { Target = target; this.ifs = ifs; }
         public string TypeName { get => Target.GetType().FullName; set { } }
         public bool CanCastTo(Type t, object o) => ifs.Any(t.IsAssignableFrom);
 

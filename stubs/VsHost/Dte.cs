@@ -162,7 +162,7 @@ namespace VsHost
         }
 
         public IEnumerable<Buf> DirtyBufs => Bufs.Values.Where(b => b.Dirty);
-        public void SaveAll() { foreach (var b in DirtyBufs.ToList()) b.Save(); }
+        public void SaveAll() { foreach (var d in docs.Values.ToList()) d.Designer?.Save(); foreach (var b in DirtyBufs.ToList()) b.Save(); }
         internal void Changed() => Ui?.Changed();
 
         void DeleteSelected()
@@ -271,7 +271,7 @@ namespace VsHost
         /// <summary>Yes saves, No throws the edits away (the buffer is read again from disk).</summary>
         public void Close(vsSaveChanges save)
         {
-            if (DW != null) { Designer.Close(save == vsSaveChanges.vsSaveChangesYes); Designer = null; D.CloseWin(DW); }
+            if (DW != null) { D.CloseWin(DW); Designer.Close(save == vsSaveChanges.vsSaveChangesYes); Designer = null; }
             if (B.Dirty && save == vsSaveChanges.vsSaveChangesYes) B.Save();
             else if (B.Dirty && save == vsSaveChanges.vsSaveChangesNo) B.Load();
             if (W != null) D.CloseWin(W);
