@@ -11,7 +11,6 @@ namespace Microsoft.Office.Core
 
     public interface CommandBar
     {
-        string Name { get; }
         CommandBarControls Controls { get; }
     }
 
