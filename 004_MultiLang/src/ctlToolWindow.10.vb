@@ -494,8 +494,10 @@ Partial Public Class ctlToolWindow
         ' within the parsed statement.
         RefCount = Parser2.Parse(EPnt)
 
-        ' Update the string in the structured view and to source
-        Parser2.Item(SourceInfo.IndexOnLine).QuickUpdateString(NewText)
+        ' Update the string in the structured view and to source: Text escapes it as the literal
+        ' needs, and RawText is what QuickUpdateString writes.
+        Parser2.Item(SourceInfo.IndexOnLine).Text = NewText
+        Parser2.Item(SourceInfo.IndexOnLine).QuickUpdateString(Parser2.Item(SourceInfo.IndexOnLine).RawText)
 
         ' Update the source code view
         OrgCol = CurrentProject.OriginalLanguage.SourceColumn

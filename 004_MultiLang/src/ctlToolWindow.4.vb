@@ -84,10 +84,10 @@ Partial Public Class ctlToolWindow
             End If
         End If
 
-        ' These two calls sit outside the dlgRes checks and run whatever the outcome of the steps
-        ' above.
-        CurrentProject.CheckDatabaseVersion()
-        CurrentProject.CreateToolboxBitmapCache()
+        If dlgRes = DialogResult.OK Then
+            CurrentProject.CheckDatabaseVersion()
+            CurrentProject.CreateToolboxBitmapCache()
+        End If
 
         ' Check template file for MlString class
         Parser2.MlHideString = CurrentProject.MlHideCommentString

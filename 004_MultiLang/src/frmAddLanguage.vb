@@ -27,6 +27,7 @@ Friend Class frmAddLanguage
     Private Response As DialogResult
     Private Project As clsProject
     Private rsLang As Recordset
+    Private Added As MyCultureInfo
 
     Public Function AddLanguage(ByVal prj As clsProject, ByRef CopyCurrentToThisLangId As Integer) As DialogResult
         ' Stays Cancel unless btOk_Click sets it, so closing the window any other way reports
@@ -56,11 +57,11 @@ Friend Class frmAddLanguage
         Me.ShowDialog()
 
         ' 5) Read the result
-        lng1 = LangList.SelectedMyCulture
+        lng1 = Added
         If Response = DialogResult.OK Then
             If rbInitCurrent.Checked Then
                 ' The caller does the copy from the current texts. This only passes the LCID of
-                ' the culture selected in the list.
+                ' the language added, which is the neutral parent when only that was added.
                 CopyCurrentToThisLangId = lng1.CultureInfo.LCID
             ElseIf rbInitLang.Checked Then
                 lng2 = DirectCast(cboCopyFrom.SelectedItem, MyCultureInfo)
@@ -148,6 +149,7 @@ Friend Class frmAddLanguage
 
         If Ok Then
             Project.Languages.AddToPdb(o, Project.Pdb)
+            Added = o
             Response = DialogResult.OK
             ' AddLanguage returns Response, not the result of ShowDialog, so Response must be set
             ' before closing.

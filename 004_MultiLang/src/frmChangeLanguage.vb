@@ -32,14 +32,17 @@ Public Class frmChangeLanguage
             Dim newLCID As Integer = cult.CultureInfo.LCID
             Dim newLangName As String = cult.CultureInfo.DisplayName
             Dim oldLCID As Integer = mci.CultureInfo.LCID
-            ' Picking the same language writes nothing.
-            If newLCID <> oldLCID Then
-                ' If the language is already in the project, nothing is changed, but the dialog
-                ' still returns OK.
+            ' Picking the same language writes nothing, and the dialog returns Cancel.
+            If newLCID = oldLCID Then
+                result = System.Windows.Forms.DialogResult.Cancel
+            Else
+                ' If the language is already in the project, nothing is changed, and the dialog
+                ' returns Cancel.
                 If CurrentProject.Languages.ExistsByLCID(newLCID) Then
                     clsMessage.ShowMessage(MLString.ml_string(309, "This language is already used in the project."), _
                                            MessageBoxButtons.OK, _
                                            MessageBoxIcon.Warning)
+                    result = System.Windows.Forms.DialogResult.Cancel
                 Else
                     With CurrentProject.Pdb
                         ' The steps run in this order so the new language row exists before any

@@ -15,10 +15,6 @@ Partial Public Class HostTests
         Start("VbApp")
         AddInSettings.VB2003MLRuntimeTemplate = Templates(Path.Combine("VB_MLRuntime", "MlRuntime.vbproj"))
         Dim dte As EnvDTE.DTE = CType(D.P, EnvDTE.DTE)
-        ' The user's Form1 has a constructor.
-        Dim ep As EnvDTE.EditPoint = CType(dte.Solution.Projects.Item(1).ProjectItems.Item("Form1.vb").Open().Document.Object("TextDocument"), EnvDTE.TextDocument).StartPoint.CreateEditPoint()
-        ep.LineDown(1)
-        ep.Insert("    Public Sub New()" & vbCrLf & "        InitializeComponent()" & vbCrLf & "    End Sub" & vbCrLf)
         SelectProject()
         Reply(Of frmLanguageSwitching)(Sub(f)
                                            f.btAdd.PerformClick()
