@@ -204,8 +204,8 @@ Partial Public Class ctlToolWindow
                         If lhasServiceContainer Then
                             lresourceService = lserviceContainer.GetService(GetType(System.ComponentModel.Design.IResourceService))
                             lresxReader = lresourceService.GetResourceReader(System.Globalization.CultureInfo.InvariantCulture)
+                            lresxSet = New System.Resources.ResourceSet(lresxReader)
                         End If
-                        lresxSet = New System.Resources.ResourceSet(lresxReader)
                     End If
 
                     ' Classes without an InitializeComponent method get no nodes in the tree.
@@ -287,9 +287,9 @@ Partial Public Class ctlToolWindow
                                 larrNames = lstrClass.Split(DelimiterDot)
                                 Dim upper As Integer = larrNames.GetUpperBound(0)
                                 lstrControl = larrNames(upper)
-                                ' Variable nodes are inserted after the previous one, so they keep
-                                ' the order of InitializeComponent.
-                                lintNode = control.InsertItem(lintNode + 1, lstrName)
+                                ' Variable nodes are appended after the component's last dependent,
+                                ' so they keep the order of InitializeComponent.
+                                lintNode = control.InsertItem(componentNode + control.get_DependentCount(componentNode, 1) + 1, lstrName)
                                 control.set_ItemData(lintNode, 1)
                                 control.set_ItemLevel(lintNode, 2)
                                 control.set_CellText(lintNode, 1, lstrControl)

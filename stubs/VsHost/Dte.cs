@@ -46,7 +46,7 @@ namespace VsHost
         System.Diagnostics.Process build;
         bool building, cancel;
 
-        public Dte() : base(typeof(DTE))
+        public Dte() : base(typeof(DTE), typeof(_DTE))
         {
             Sol = new Sol(this);
             Docs = new Docs(this);

@@ -137,6 +137,22 @@ Partial Public Class HostTests
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
+        <Fact>
+        Public Sub J11_ScanningInitializeComponent_ListsTheFormsControls()
+            H.Start("VbApp")
+            H.SelectProject()
+            Pump()
+            H.Reply(Of frmProjectProperties)(Sub(f)
+                                                 f.PrjProps.chkScanInitComp.Checked = True
+                                                 f.btOk.PerformClick()
+                                             End Sub)
+            H.Press(H.Tool.tbProjectProperties)
+            H.Press(H.Tool.tbRefresh)
+            H.Pick("RescanControls")
+            Assert.Equal("Greet", H.Tool.stControls.get_CellText(Row("Button1", "Text"), 3))
+            Assert.DoesNotContain("frmError", H.Seen)
+        End Sub
+
         <Theory, InlineData("VbApp", "Button1"), InlineData("CsApp", "button1")>
         Public Sub J14_ATranslationTypedForAButton_ReachesTheDesignerForThatCulture(ByVal name As String, ByVal button As String)
             Scan(name)
