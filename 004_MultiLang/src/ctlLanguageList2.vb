@@ -66,6 +66,10 @@ Public Class ctlLanguageList2
         RaiseEvent CultureChanged(Me, e)
     End Sub
 
+    Private Sub ctlLanguageList2_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        SelectedLcId = SelectedLcId ' scrolls a selection made before the list had a window into view
+    End Sub
+
     Private Sub lvCultures_DoubleClick(ByVal sender As Object, ByVal e As EventArgs) Handles lvCultures.DoubleClick
         If SelectedCulture IsNot Nothing Then RaiseEvent DoubleClick(Me, e)
     End Sub

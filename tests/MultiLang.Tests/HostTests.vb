@@ -278,6 +278,21 @@ Public Class HostTests
     End Sub
 
     <Fact>
+    Public Sub AddLanguage_OpensWithThePreselectedCultureInView()
+        Start("VbApp")
+        SelectProject()
+        Dim bounds As Drawing.Rectangle, list As ListView = Nothing
+        Reply(Of frmAddLanguage)(Sub(f)
+                                     list = CType(f.LangList.Controls(0), ListView)
+                                     bounds = list.Items.Cast(Of ListViewItem)().First(Function(i) i.Selected).Bounds
+                                     f.btCancel.PerformClick()
+                                 End Sub)
+        Press(Tool.tbAddLanguage)
+        Assert.True(list.ClientRectangle.Contains(bounds.Location), bounds.ToString())
+        NoErrors()
+    End Sub
+
+    <Fact>
     Public Sub ATranslationTyped_IsStored_AndSurvivesARestart()
         Start("VbApp")
         Prepare("Greetings", "Hello, ")
