@@ -396,7 +396,7 @@ Partial Public Class frmExcel
         btNext.Enabled = OkToGotoNextStep()
     End Sub
 
-    Private Sub txtFilename_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFilename.TextChanged, cboWorksheet.TextChanged
+    Private Sub txtFilename_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles txtFilename.TextChanged, cboWorksheet.TextChanged, cboWorksheet.SelectedIndexChanged
         btNext.Enabled = OkToGotoNextStep()
     End Sub
 

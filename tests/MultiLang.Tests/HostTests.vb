@@ -316,6 +316,33 @@ Public Class HostTests
     End Function
 
     <Fact>
+    Public Sub ExcelImport_FromASheetChosenInTheList()
+        Start("VbApp")
+        Prepare("Greetings")
+        Dim xls As String = Path.Combine(Dir, "Other.xls")
+        Dim wb As Object = CreateObject("Excel.Application").Workbooks.Add(-4167), ws As Object = wb.ActiveSheet
+        ws.Name = "Weather"
+        ws.Cells(1, 2) = "German" : ws.Cells(2, 2) = 7
+        ws.Cells(3, 1) = CInt(Tool.stSource.get_CellText(Row("Greetings"), 1)) : ws.Cells(3, 2) = "Grüße"
+        wb.SaveAs(xls)
+        Reply(Of frmExcel)(Sub(f)
+                               f.optImport.Checked = True
+                               f.btNext.PerformClick()
+                               f.txtFilename.Text = xls
+                               f.btNext.PerformClick()
+                               f.cboWorksheet.SelectedItem = "Weather"
+                               Assert.True(f.btNext.Enabled)
+                               f.btNext.PerformClick()
+                               f.btNext.PerformClick()
+                               f.btStart.PerformClick()
+                               f.btFinish.PerformClick()
+                           End Sub)
+        Press(Tool.tbExcel)
+        NoErrors()
+        Assert.Equal("Grüße", Text("Greetings"))
+    End Sub
+
+    <Fact>
     Public Sub Search_FindsAString()
         Start("VbApp")
         SelectProject()
