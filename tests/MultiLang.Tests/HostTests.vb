@@ -278,6 +278,21 @@ Public Class HostTests
     End Sub
 
     <Fact>
+    Public Sub AddLanguage_OpensWithThePreselectedCultureInView()
+        Start("VbApp")
+        SelectProject()
+        Dim bounds As Drawing.Rectangle, list As ListView = Nothing
+        Reply(Of frmAddLanguage)(Sub(f)
+                                     list = CType(f.LangList.Controls(0), ListView)
+                                     bounds = list.Items.Cast(Of ListViewItem)().First(Function(i) i.Selected).Bounds
+                                     f.btCancel.PerformClick()
+                                 End Sub)
+        Press(Tool.tbAddLanguage)
+        Assert.True(list.ClientRectangle.Contains(bounds.Location), bounds.ToString())
+        NoErrors()
+    End Sub
+
+    <Fact>
     Public Sub ATranslationTyped_IsStored_AndSurvivesARestart()
         Start("VbApp")
         Prepare("Greetings", "Hello, ")
@@ -299,6 +314,33 @@ Public Class HostTests
     Private Function Text(ByVal s As String) As String
         Return Tool.stSource.get_CellText(Row(s), German())
     End Function
+
+    <Fact>
+    Public Sub ExcelImport_FromASheetChosenInTheList()
+        Start("VbApp")
+        Prepare("Greetings")
+        Dim xls As String = Path.Combine(Dir, "Other.xls")
+        Dim wb As Object = CreateObject("Excel.Application").Workbooks.Add(-4167), ws As Object = wb.ActiveSheet
+        ws.Name = "Weather"
+        ws.Cells(1, 2) = "German" : ws.Cells(2, 2) = 7
+        ws.Cells(3, 1) = CInt(Tool.stSource.get_CellText(Row("Greetings"), 1)) : ws.Cells(3, 2) = "Grüße"
+        wb.SaveAs(xls)
+        Reply(Of frmExcel)(Sub(f)
+                               f.optImport.Checked = True
+                               f.btNext.PerformClick()
+                               f.txtFilename.Text = xls
+                               f.btNext.PerformClick()
+                               f.cboWorksheet.SelectedItem = "Weather"
+                               Assert.True(f.btNext.Enabled)
+                               f.btNext.PerformClick()
+                               f.btNext.PerformClick()
+                               f.btStart.PerformClick()
+                               f.btFinish.PerformClick()
+                           End Sub)
+        Press(Tool.tbExcel)
+        NoErrors()
+        Assert.Equal("Grüße", Text("Greetings"))
+    End Sub
 
     <Fact>
     Public Sub Search_FindsAString()
