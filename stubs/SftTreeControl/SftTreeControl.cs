@@ -34,10 +34,11 @@ namespace SftTreeControl
         readonly VScrollBar vs = new() { Dock = DockStyle.Right, Visible = false };
         readonly HScrollBar hs = new() { Dock = DockStyle.Bottom, Visible = false };
         readonly Editor editor = new() { Visible = false };
-        readonly ToolTip tip = new();
+        readonly ToolTip tip = new() { ShowAlways = true };
         List<int> vis;
         Row sel, editRow;
         short editCol;
+        int sizing = -1;
         bool bulk;
         int fontH;
         (int, short) tipAt = (-2, -2);
@@ -289,6 +290,8 @@ namespace SftTreeControl
             var p = Parts(vis[v], c).LastOrDefault(q => x - X(c) >= q.X);
             return (vis[v], c, p.W > 0 && x - X(c) < p.X + p.W ? p.Area : (short)2);
         }
+        // The header divider at the right edge of a shown column, which the user drags to size it.
+        int Divider(int x, int y) => y >= HeadH ? -1 : Enumerable.Range(0, cols.Count).Where(k => Shown(cols[k]) && Math.Abs(x - X(k) - (int)cols[k].Width) <= 3).DefaultIfEmpty(-1).Last();
         void ScrollTo(int v) => vs.Value = Math.Max(0, Math.Min(v, vs.Maximum - vs.LargeChange + 1));
         void UpdateScroll()
         {
@@ -373,6 +376,7 @@ namespace SftTreeControl
             Focus();
             short b = Btn(e.Button), s = Shift(ModifierKeys);
             Raise(k => k.MouseDown(b, s, e.X, e.Y));
+            if ((sizing = b == 1 ? Divider(e.X, e.Y) : -1) >= 0) return;
             var (i, c, a) = Hit(e.X, e.Y);
             pressed = a == 6 || i >= 0 ? (i, c, a, b, s) : null;
             if (i < 0) return;
@@ -384,6 +388,7 @@ namespace SftTreeControl
         protected override void OnMouseUp(MouseEventArgs e)
         {
             base.OnMouseUp(e);
+            if (sizing >= 0) { sizing = -1; Raise(k => k.ColumnSize()); return; }
             Raise(k => k.Click());
             if (!pressed.HasValue) return;
             var (i, c, a, b, s) = pressed.Value;
@@ -403,6 +408,8 @@ namespace SftTreeControl
         protected override void OnMouseMove(MouseEventArgs e)
         {
             base.OnMouseMove(e);
+            if (sizing >= 0) { cols[sizing].Width = Math.Max(cols[sizing].MinWidth, Math.Max(4, e.X - X(sizing))); Changed(); return; }
+            Cursor = Divider(e.X, e.Y) >= 0 ? Cursors.VSplit : Cursors.Default;
             var (i, c, a) = Hit(e.X, e.Y);
             if ((i, c) == tipAt) return;
             tipAt = (i, c);
@@ -414,8 +421,11 @@ namespace SftTreeControl
                 t = p.X + p.W > W(c) ? Get(i, c).Text : "";
                 Raise(k => k.ToolTipCell(ref t, i, c));
             }
+            tip.Hide(this);
             tip.SetToolTip(this, t);
         }
+        // The right button's WM_CONTEXTMENU ends here: the grid's owner shows its own menu from ItemClick.
+        protected override void WndProc(ref Message m) { if (m.Msg != 0x7B) base.WndProc(ref m); }
         protected override bool IsInputKey(Keys keyData) =>
             (keyData & Keys.KeyCode) is Keys.Up or Keys.Down or Keys.Left or Keys.Right or Keys.PageUp or Keys.PageDown or Keys.Home or Keys.End || base.IsInputKey(keyData);
         protected override void OnKeyDown(KeyEventArgs e)
