@@ -22,6 +22,7 @@ Public Class HostTests
     Private ReadOnly Replies As New Generic.Dictionary(Of Type, Action(Of Form))
     Private ReadOnly Answered As New Generic.HashSet(Of Form)
     Private Popup As ImageMenuItem()
+    Private Popups As Integer
     Private Failure As Exception
 
     Private Sub Start(ByVal name As String)
@@ -78,6 +79,7 @@ Public Class HostTests
     ''' <summary>A popup menu of the tool window: its items are kept for Pick, and it closes at once.</summary>
     Private Sub Popped(ByVal sender As Object, ByVal e As EventArgs)
         Popup = CType(sender, Menu).MenuItems.OfType(Of ImageMenuItem)().ToArray()
+        Popups += 1
         CType(sender, Menu).MenuItems.Clear()
     End Sub
 
@@ -110,8 +112,11 @@ Public Class HostTests
         Do Until hit(1) = col OrElse x > grid.Width : x += 4 : Send(grid, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, x, y, 0)) : Loop
         RemoveHandler t.ToolTipCell, probe
         Assert.Equal({row, col}, hit)
-        Send(grid, "OnMouseDown", New MouseEventArgs(b, 1, x, y, 0))
-        Send(grid, "OnMouseUp", New MouseEventArgs(b, 1, x, y, 0))
+        ' Button down and up reach the grid as the system's messages (WM_LBUTTONDOWN/UP or WM_RBUTTONDOWN/UP).
+        Dim m As Integer = If(b = MouseButtons.Right, &H204, &H201)
+        For Each msg As Message In {Message.Create(grid.Handle, m, New IntPtr(If(b = MouseButtons.Right, 2, 1)), New IntPtr(y << 16 Or x)), Message.Create(grid.Handle, m + 1, IntPtr.Zero, New IntPtr(y << 16 Or x))}
+            grid.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {msg})
+        Next
     End Sub
 
     ''' <summary>Types into the grid's open cell editor and presses a key there (Enter, then Escape to leave).</summary>
@@ -329,6 +334,18 @@ Public Class HostTests
         Press(Tool.tbCopy)
         Assert.Equal({"Greetings", "Hello, ", ""}, {Text("Greetings"), Text("Hello, "), Text("!")})
         Assert.Equal(2, Db("SELECT COUNT(*) FROM GeneralTexts WHERE LanguageID = 7"))
+        NoErrors()
+    End Sub
+
+    <Fact>
+    Public Sub RightClicksInARow_EachPopExactlyTheMenuOfTheirCell()
+        Start("VbApp")
+        Prepare("Greetings")
+        For Each c As Integer In {German(), 2, German()}
+            Dim n As Integer = Popups
+            Click(Tool.stSource, Row("Greetings"), c, MouseButtons.Right)
+            Assert.Equal({n + 1, If(c = 2, 0, 1)}, {Popups, Popup.Count(Function(i) i.Key = "RemoveLanguage")})
+        Next
         NoErrors()
     End Sub
 
