@@ -113,8 +113,8 @@ Public Class HostTests
         RemoveHandler t.ToolTipCell, probe
         Assert.Equal({row, col}, hit)
         ' Button down and up reach the grid as the system's messages (WM_LBUTTONDOWN/UP or WM_RBUTTONDOWN/UP).
-        Dim m As Integer = If(b = MouseButtons.Right, &H204, &H201)
-        For Each msg As Message In {Message.Create(grid.Handle, m, New IntPtr(If(b = MouseButtons.Right, 2, 1)), New IntPtr(y << 16 Or x)), Message.Create(grid.Handle, m + 1, IntPtr.Zero, New IntPtr(y << 16 Or x))}
+        Dim m As Integer = If(b = MouseButtons.Right, &H204, &H201), at As New IntPtr(y << 16 Or x)
+        For Each msg As Message In {Message.Create(grid.Handle, m, New IntPtr(If(b = MouseButtons.Right, 2, 1)), at), Message.Create(grid.Handle, m + 1, IntPtr.Zero, at)}
             grid.GetType().GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grid, {msg})
         Next
     End Sub
