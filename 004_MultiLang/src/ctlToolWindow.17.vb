@@ -178,7 +178,7 @@ Partial Public Class ctlToolWindow
 							' Polls every 100 ms, repeating this step until the reloaded designer
 							' has at least as many components as when it was opened and is no
 							' longer loading.
-							If .oHost.Container.Components.Count < .CompCount Then
+							If .HasDesigner AndAlso .oHost.Container.Components.Count < .CompCount Then
 								oOutputPane.OutputString("Components.Count " & .oHost.Container.Components.Count & vbCrLf)
 								oOutputPane.OutputString("CompCount        " & .CompCount & vbCrLf)
 
@@ -188,7 +188,7 @@ Partial Public Class ctlToolWindow
 								Exit Do
 							End If
 
-							If .oHost.Loading Then
+							If .HasDesigner AndAlso .oHost.Loading Then
 								ActionList.PrevStep()
 								ActionTimer.Interval = 100
 								ActionTimer.Start()

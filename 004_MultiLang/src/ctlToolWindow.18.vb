@@ -255,8 +255,8 @@ Partial Public Class ctlToolWindow
                         End If
                         With loc
                             .ComponentName = litem.Name
-                            .FullPropName = Me.Name
-                            .SimpleName = Me.Name
+                            .FullPropName = lenvCodeElement.Name
+                            .SimpleName = lenvCodeElement.Name
                             .StringID = -1
                             .ArrayIndexOrCount = -1
                             .ResourceName = "$this"

@@ -675,28 +675,33 @@ Public Class frmAlternativeRuntimeSupport
                                     fm = FindFunctionRecursive2(cm, cm.Name)
 
                             End Select
-                            OpenBrace = fm.StartPoint.CreateEditPoint
-                            ' The search starts at the constructor but can run past its end. The
-                            ' match counts only if it still lies before fm.EndPoint.
-                            YesRemove = OpenBrace.FindPattern("^[ \t]*ml_UpdateControls", EnvDTE.vsFindOptions.vsFindOptionsRegularExpression, Pattern, Ranges)
-                            If YesRemove Then
-                                If Pattern.LessThan(fm.EndPoint) Then
-                                    ' The text from the start of the matched line to the start of
-                                    ' the next line is deleted, which removes exactly that one
-                                    ' line.
-                                    Pattern.StartOfLine()
-                                    CloseBrace = Pattern.CreateEditPoint
-                                    CloseBrace.LineDown(1)
-                                    Pattern.Delete(CloseBrace)
-                                    .set_CellText(m, enumComponentsColumns.colAddHandler, "Removed")
-                                    .set_CellPicture(m, enumComponentsColumns.colAddHandler, mRedCross)
+                            If fm Is Nothing Then
+                                .set_CellText(m, enumComponentsColumns.colAddHandler, "Constructor not found")
+                                .set_CellPicture(m, enumComponentsColumns.colAddHandler, mRedCross)
+                            Else
+                                OpenBrace = fm.StartPoint.CreateEditPoint
+                                ' The search starts at the constructor but can run past its end. The
+                                ' match counts only if it still lies before fm.EndPoint.
+                                YesRemove = OpenBrace.FindPattern("^[ \t]*ml_UpdateControls", EnvDTE.vsFindOptions.vsFindOptionsRegularExpression, Pattern, Ranges)
+                                If YesRemove Then
+                                    If Pattern.LessThan(fm.EndPoint) Then
+                                        ' The text from the start of the matched line to the start of
+                                        ' the next line is deleted, which removes exactly that one
+                                        ' line.
+                                        Pattern.StartOfLine()
+                                        CloseBrace = Pattern.CreateEditPoint
+                                        CloseBrace.LineDown(1)
+                                        Pattern.Delete(CloseBrace)
+                                        .set_CellText(m, enumComponentsColumns.colAddHandler, "Removed")
+                                        .set_CellPicture(m, enumComponentsColumns.colAddHandler, mRedCross)
+                                    Else
+                                        .set_CellText(m, enumComponentsColumns.colAddHandler, "Not found")
+                                        .set_CellPicture(m, enumComponentsColumns.colAddHandler, mRedCross)
+                                    End If
                                 Else
                                     .set_CellText(m, enumComponentsColumns.colAddHandler, "Not found")
                                     .set_CellPicture(m, enumComponentsColumns.colAddHandler, mRedCross)
                                 End If
-                            Else
-                                .set_CellText(m, enumComponentsColumns.colAddHandler, "Not found")
-                                .set_CellPicture(m, enumComponentsColumns.colAddHandler, mRedCross)
                             End If
                         Else
                             .set_CellText(m, enumComponentsColumns.colAddHandler, "Not processed")

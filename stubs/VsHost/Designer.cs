@@ -34,6 +34,7 @@ namespace VsHost
         readonly Dictionary<string, object> inv = new Dictionary<string, object>(), codeValues = new Dictionary<string, object>();
         readonly Dictionary<string, Dictionary<string, object>> res = new Dictionary<string, Dictionary<string, object>>();
         readonly HashSet<string> toWrite = new HashSet<string>();
+        readonly Dictionary<string, DateTime> readAt = new Dictionary<string, DateTime>();
         List<XElement> meta = new List<XElement>();
 
         public IDesignerHost Host { get; private set; }
@@ -67,7 +68,7 @@ namespace VsHost
             foreach (var f in Directory.GetFiles(Path.GetDirectoryName(resBase), Path.GetFileName(resBase) + "*.resx"))
             {
                 var c = Path.GetFileNameWithoutExtension(f).Substring(Path.GetFileName(resBase).Length).TrimStart('.');
-                if (c == "" || IsCulture(c)) res[c] = ReadResx(f);
+                if (c == "" || IsCulture(c)) { res[c] = ReadResx(f); readAt[c] = File.GetLastWriteTimeUtc(f); }
                 if (c == "") meta = XDocument.Load(f).Root.Elements("metadata").ToList();
             }
             localizable = Meta("$this.Localizable") == "True";
@@ -111,6 +112,16 @@ namespace VsHost
                 foreach (DictionaryEntry e in r) if (data.Contains((string)e.Key)) d[(string)e.Key] = e.Value;
             }
             return d;
+        }
+
+        /// <summary>Reads again each culture's .resx that changed on disk since and has no edits here, as Visual Studio reloads a designer whose files changed outside it.</summary>
+        void ReadChanged()
+        {
+            foreach (var f in Directory.GetFiles(Path.GetDirectoryName(resBase), Path.GetFileName(resBase) + ".*.resx"))
+            {
+                var c = Path.GetFileNameWithoutExtension(f).Substring(Path.GetFileName(resBase).Length + 1);
+                if (IsCulture(c) && !toWrite.Contains(c) && (!readAt.TryGetValue(c, out var t) || t != File.GetLastWriteTimeUtc(f))) { res[c] = ReadResx(f); readAt[c] = File.GetLastWriteTimeUtc(f); }
+            }
         }
 
         /// <summary>The object and descriptor a resource key names, e.g. "Button1.Text" or "$this.Text".</summary>
@@ -172,6 +183,7 @@ namespace VsHost
             if (ci.Equals(lang)) return;
             var old = lang;
             Flush();
+            ReadChanged();
             lang = ci; metaDirty = true;
             if (ci.Name != "" && !localizable) { localizable = true; ((IComponentChangeService)Host).OnComponentChanged(Host.RootComponent, locPd, false, true); }
             Apply();
@@ -233,6 +245,7 @@ namespace VsHost
                 x.Root.Add(meta);
             }
             x.Save(path);
+            readAt[c] = File.GetLastWriteTimeUtc(path);
             if (isNew) addFile?.Invoke(path);
         }
 

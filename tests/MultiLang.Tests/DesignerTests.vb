@@ -137,19 +137,35 @@ Partial Public Class HostTests
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
-        <Fact>
-        Public Sub J11_ScanningInitializeComponent_ListsTheFormsControls()
-            H.Start("VbApp")
-            H.SelectProject()
-            Pump()
+        ''' <summary>Sets "Scan Init Comp" in Project Properties, with "Always rescan controls" off, and rescans through the Refresh button's menu (J10, J11).</summary>
+        Private Sub Rescan(ByVal initComp As Boolean, ByVal key As String)
             H.Reply(Of frmProjectProperties)(Sub(f)
-                                                 f.PrjProps.chkScanInitComp.Checked = True
+                                                 f.PrjProps.chkScanInitComp.Checked = initComp
+                                                 f.PrjProps.chkAlwaysScanControls.Checked = False
                                                  f.btOk.PerformClick()
                                              End Sub)
             H.Press(H.Tool.tbProjectProperties)
             H.Press(H.Tool.tbRefresh)
-            H.Pick("RescanControls")
+            H.Pick(key)
+            Pump()
+        End Sub
+
+        <Fact>
+        Public Sub J11_ScanningInitializeComponent_ListsTheFormsControls()
+            Scan("VbApp")
+            Rescan(True, "RescanControls")
             Assert.Equal("Greet", H.Tool.stControls.get_CellText(Row("Button1", "Text"), 3))
+            Assert.DoesNotContain("frmError", H.Seen)
+        End Sub
+
+        <Fact>
+        Public Sub J11_AProjectScannedThroughInitializeComponent_ReopensWithTheFormsName()
+            Scan("VbApp")
+            Rescan(True, "RescanControls")
+            H.Restart()
+            H.SelectProject()
+            Pump()
+            Assert.Equal("Form1", H.Tool.stControls.get_CellText(Row("Form1", "Text"), 3))
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
@@ -230,8 +246,7 @@ Partial Public Class HostTests
                 Resources("AlternativeSupport")
                 H.D.ExecuteCommand("File.SaveAll", "")
                 Assert.Equal(add, File.ReadAllText(Path.Combine(H.Dir, form)).Contains(method))
-                ' Remove Support ends in an error on the designer file's part of the form class, which has no constructor.
-                If add Then Assert.DoesNotContain("frmError", H.Seen)
+                Assert.DoesNotContain("frmError", H.Seen)
             Next
         End Sub
 
@@ -245,6 +260,19 @@ Partial Public Class HostTests
             Assert.Equal(Drawing.Color.PapayaWhip.ToArgb(), Look(Row(button, "Text"), German(), tip).ToArgb())
             Assert.Equal("DB:Greet" & vbCrLf & "ResX:Hallo", tip)
             Assert.Equal(Drawing.Color.White.ToArgb(), Look(Row("Form1", "Text"), German(), tip).ToArgb())
+            Assert.DoesNotContain("frmError", H.Seen)
+        End Sub
+
+        <Fact>
+        Public Sub J36_CompareAfterAnInitializeComponentScan_MarksTheEditedCell()
+            Scan("VbApp")
+            Rescan(True, "RescanControls")
+            AddGerman()
+            Rescan(False, "FullRescan")
+            WriteResx("Form1.de.resx", "Button1.Text", "Hallo")
+            Resources("CompareResources")
+            Dim tip As String = Nothing
+            Assert.Equal(Drawing.Color.PapayaWhip.ToArgb(), Look(Row("Button1", "Text"), German(), tip).ToArgb())
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
