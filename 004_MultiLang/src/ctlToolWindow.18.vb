@@ -457,12 +457,12 @@ Partial Public Class ctlToolWindow
                                 ' lblnIsRaw is true when no literal and no resource text was found
                                 ' for the property.
                                 Dim lblnIsRaw As Boolean = lstrText = ""
-                                lvarResXStringID = GetStringID(litem.Name, lstrProp, lstrProp, lblnResXChanged, loc.IsHidden, False, False, lblnIsRaw)
+                                lvarResXStringID = GetStringID(litem.Name, resx_fullPropName, lstrProp, lblnResXChanged, loc.IsHidden, False, False, lblnIsRaw)
                                 ' A string is created only when none exists, the project has an
                                 ' original language, and some text was found. The node is then
                                 ' marked changed.
                                 If lvarResXStringID = -1 AndAlso CurrentProject.OriginalLanguage IsNot Nothing AndAlso lstrText <> "" Then
-                                    NewPropertyWithString(litem.Name, lstrProp, lstrProp, lstrText, lvarResXStringID)
+                                    NewPropertyWithString(litem.Name, resx_fullPropName, lstrProp, lstrText, lvarResXStringID)
                                     lblnResXChanged = True
                                 End If
                                 loc.StringID = lvarResXStringID

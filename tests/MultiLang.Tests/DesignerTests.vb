@@ -166,6 +166,7 @@ Partial Public Class HostTests
             H.SelectProject()
             Pump()
             Assert.Equal("Form1", H.Tool.stControls.get_CellText(Row("Form1", "Text"), 3))
+            Assert.NotEqual("", H.Tool.stControls.get_CellText(Row("Form1", "Text"), 2))
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
