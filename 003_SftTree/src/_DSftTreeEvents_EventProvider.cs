@@ -98,7 +98,7 @@ namespace SftTree {
                 // removing VirtualItem leaves 2 and keeps the point. With only the VirtualItem
                 // entry, count is 1 and the point is released. The list is shared by every event
                 // kind, so release happens only when no sink of any kind remains.
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -164,7 +164,7 @@ namespace SftTree {
         public void remove_TopChange(_DSftTreeEvents_TopChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -217,7 +217,7 @@ namespace SftTree {
         public void remove_ToolTipVScroll(_DSftTreeEvents_ToolTipVScrollEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -270,7 +270,7 @@ namespace SftTree {
         public void remove_ToolTipColumn(_DSftTreeEvents_ToolTipColumnEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -323,7 +323,7 @@ namespace SftTree {
         public void remove_ToolTipCell(_DSftTreeEvents_ToolTipCellEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -376,7 +376,7 @@ namespace SftTree {
         public void remove_SortCompare(_DSftTreeEvents_SortCompareEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -429,7 +429,7 @@ namespace SftTree {
         public void remove_PostEdit(_DSftTreeEvents_PostEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -482,7 +482,7 @@ namespace SftTree {
         public void remove_OLEStartDrag(_DSftTreeEvents_OLEStartDragEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -535,7 +535,7 @@ namespace SftTree {
         public void remove_OLESetData(_DSftTreeEvents_OLESetDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -588,7 +588,7 @@ namespace SftTree {
         public void remove_OLEGiveFeedback(_DSftTreeEvents_OLEGiveFeedbackEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -641,7 +641,7 @@ namespace SftTree {
         public void remove_OLEDragOver(_DSftTreeEvents_OLEDragOverEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -693,7 +693,7 @@ namespace SftTree {
         public void remove_OLEDragDrop(_DSftTreeEvents_OLEDragDropEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -746,7 +746,7 @@ namespace SftTree {
         public void remove_OLECompleteDrag(_DSftTreeEvents_OLECompleteDragEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -798,7 +798,7 @@ namespace SftTree {
         public void remove_OffsetChange(_DSftTreeEvents_OffsetChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -851,7 +851,7 @@ namespace SftTree {
         public void remove_MouseUp(_DSftTreeEvents_MouseUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -903,7 +903,7 @@ namespace SftTree {
         public void remove_MouseMove(_DSftTreeEvents_MouseMoveEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -955,7 +955,7 @@ namespace SftTree {
         public void remove_MouseDown(_DSftTreeEvents_MouseDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1006,7 +1006,7 @@ namespace SftTree {
         public void remove_KeyUp(_DSftTreeEvents_KeyUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1059,7 +1059,7 @@ namespace SftTree {
         public void remove_KeyPress(_DSftTreeEvents_KeyPressEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1111,7 +1111,7 @@ namespace SftTree {
         public void remove_KeyDown(_DSftTreeEvents_KeyDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1164,7 +1164,7 @@ namespace SftTree {
         public void remove_ItemDeleted(_DSftTreeEvents_ItemDeletedEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1216,7 +1216,7 @@ namespace SftTree {
         public void remove_ItemDblClick(_DSftTreeEvents_ItemDblClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1268,7 +1268,7 @@ namespace SftTree {
         public void remove_ItemClickAgain(_DSftTreeEvents_ItemClickAgainEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1321,7 +1321,7 @@ namespace SftTree {
         public void remove_ItemClick(_DSftTreeEvents_ItemClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1374,7 +1374,7 @@ namespace SftTree {
         public void remove_DragStarting(_DSftTreeEvents_DragStartingEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1425,7 +1425,7 @@ namespace SftTree {
         public void remove_DblClick(_DSftTreeEvents_DblClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1478,7 +1478,7 @@ namespace SftTree {
         public void remove_ColumnsReordered(_DSftTreeEvents_ColumnsReorderedEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1530,7 +1530,7 @@ namespace SftTree {
         public void remove_ColumnSize(_DSftTreeEvents_ColumnSizeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1583,7 +1583,7 @@ namespace SftTree {
         public void remove_Click(_DSftTreeEvents_ClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1634,7 +1634,7 @@ namespace SftTree {
         public void remove_CEKeyUp(_DSftTreeEvents_CEKeyUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1686,7 +1686,7 @@ namespace SftTree {
         public void remove_CEKeyPress(_DSftTreeEvents_CEKeyPressEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1739,7 +1739,7 @@ namespace SftTree {
         public void remove_CEKeyDown(_DSftTreeEvents_CEKeyDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1792,7 +1792,7 @@ namespace SftTree {
         public void remove_CEClick(_DSftTreeEvents_CEClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1844,7 +1844,7 @@ namespace SftTree {
         public void remove_CEChange(_DSftTreeEvents_CEChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1896,7 +1896,7 @@ namespace SftTree {
         public void remove_CaretChange(_DSftTreeEvents_CaretChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -1948,7 +1948,7 @@ namespace SftTree {
         public void remove_AutoEndDragging(_DSftTreeEvents_AutoEndDraggingEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -2000,7 +2000,7 @@ namespace SftTree {
         public void remove_AutoDragging(_DSftTreeEvents_AutoDraggingEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -2053,7 +2053,7 @@ namespace SftTree {
         public void remove_AutoCancelDragging(_DSftTreeEvents_AutoCancelDraggingEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
@@ -2106,7 +2106,7 @@ namespace SftTree {
         public void remove_AfterEdit(_DSftTreeEvents_AfterEditEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
-                int count = this.m_aEventSinkHelpers.Count;
+                int count = ((this.m_aEventSinkHelpers == null) ? 0 : this.m_aEventSinkHelpers.Count);
                 int index;
                 for (index = 0; (index < count); index = (index + 1)) {
                     SftTree._DSftTreeEvents_SinkHelper sinkHelper = ((SftTree._DSftTreeEvents_SinkHelper)(this.m_aEventSinkHelpers[index]));
