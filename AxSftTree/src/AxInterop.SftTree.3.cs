@@ -506,45 +506,45 @@ namespace AxSftTree
         
         /// <summary>
         /// Each Raise method forwards one control event to its host delegate and does nothing when
-        /// no handler is attached. The fields a through ap each hold one event's handlers.
+        /// no handler is attached. Each event's handlers are held in a field named after it.
         /// </summary>
         internal void RaiseOnVirtualItem(object sender, _DSftTreeEvents_VirtualItemEvent e)
         {
-            if (this.a != null)
+            if (this.virtualItemHandlers != null)
             {
-                this.a(sender, e);
+                this.virtualItemHandlers(sender, e);
             }
         }
         
         internal void RaiseOnTopChange(object sender, _DSftTreeEvents_TopChangeEvent e)
         {
-            if (this.b != null)
+            if (this.topChangeHandlers != null)
             {
-                this.b(sender, e);
+                this.topChangeHandlers(sender, e);
             }
         }
         
         internal void RaiseOnToolTipVScroll(object sender, _DSftTreeEvents_ToolTipVScrollEvent e)
         {
-            if (this.c != null)
+            if (this.toolTipVScrollHandlers != null)
             {
-                this.c(sender, e);
+                this.toolTipVScrollHandlers(sender, e);
             }
         }
         
         internal void RaiseOnToolTipColumn(object sender, _DSftTreeEvents_ToolTipColumnEvent e)
         {
-            if (this.d != null)
+            if (this.toolTipColumnHandlers != null)
             {
-                this.d(sender, e);
+                this.toolTipColumnHandlers(sender, e);
             }
         }
         
         internal void RaiseOnToolTipCell(object sender, _DSftTreeEvents_ToolTipCellEvent e)
         {
-            if (this.f != null)
+            if (this.toolTipCellHandlers != null)
             {
-                this.f(sender, e);
+                this.toolTipCellHandlers(sender, e);
             }
         }
         
@@ -554,161 +554,161 @@ namespace AxSftTree
         /// </summary>
         internal void RaiseOnSortCompare(object sender, _DSftTreeEvents_SortCompareEvent e)
         {
-            if (this.g != null)
+            if (this.sortCompareHandlers != null)
             {
-                this.g(sender, e);
+                this.sortCompareHandlers(sender, e);
             }
         }
         
         internal void RaiseOnPostEdit(object sender, _DSftTreeEvents_PostEditEvent e)
         {
-            if (this.h != null)
+            if (this.postEditHandlers != null)
             {
-                this.h(sender, e);
+                this.postEditHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOLEStartDrag(object sender, _DSftTreeEvents_OLEStartDragEvent e)
         {
-            if (this.i != null)
+            if (this.oleStartDragHandlers != null)
             {
-                this.i(sender, e);
+                this.oleStartDragHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOLESetData(object sender, _DSftTreeEvents_OLESetDataEvent e)
         {
-            if (this.j != null)
+            if (this.oleSetDataHandlers != null)
             {
-                this.j(sender, e);
+                this.oleSetDataHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOLEGiveFeedback(object sender, _DSftTreeEvents_OLEGiveFeedbackEvent e)
         {
-            if (this.k != null)
+            if (this.oleGiveFeedbackHandlers != null)
             {
-                this.k(sender, e);
+                this.oleGiveFeedbackHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOLEDragOver(object sender, _DSftTreeEvents_OLEDragOverEvent e)
         {
-            if (this.l != null)
+            if (this.oleDragOverHandlers != null)
             {
-                this.l(sender, e);
+                this.oleDragOverHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOLEDragDrop(object sender, _DSftTreeEvents_OLEDragDropEvent e)
         {
-            if (this.m != null)
+            if (this.oleDragDropHandlers != null)
             {
-                this.m(sender, e);
+                this.oleDragDropHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOLECompleteDrag(object sender, _DSftTreeEvents_OLECompleteDragEvent e)
         {
-            if (this.n != null)
+            if (this.oleCompleteDragHandlers != null)
             {
-                this.n(sender, e);
+                this.oleCompleteDragHandlers(sender, e);
             }
         }
         
         internal void RaiseOnOffsetChange(object sender, _DSftTreeEvents_OffsetChangeEvent e)
         {
-            if (this.o != null)
+            if (this.offsetChangeHandlers != null)
             {
-                this.o(sender, e);
+                this.offsetChangeHandlers(sender, e);
             }
         }
         
         internal void RaiseOnMouseUpEvent(object sender, _DSftTreeEvents_MouseUpEvent e)
         {
-            if (this.p != null)
+            if (this.mouseUpEventHandlers != null)
             {
-                this.p(sender, e);
+                this.mouseUpEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnMouseMoveEvent(object sender, _DSftTreeEvents_MouseMoveEvent e)
         {
-            if (this.q != null)
+            if (this.mouseMoveEventHandlers != null)
             {
-                this.q(sender, e);
+                this.mouseMoveEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnMouseDownEvent(object sender, _DSftTreeEvents_MouseDownEvent e)
         {
-            if (this.r != null)
+            if (this.mouseDownEventHandlers != null)
             {
-                this.r(sender, e);
+                this.mouseDownEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnKeyUpEvent(object sender, _DSftTreeEvents_KeyUpEvent e)
         {
-            if (this.s != null)
+            if (this.keyUpEventHandlers != null)
             {
-                this.s(sender, e);
+                this.keyUpEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnKeyPressEvent(object sender, _DSftTreeEvents_KeyPressEvent e)
         {
-            if (this.t != null)
+            if (this.keyPressEventHandlers != null)
             {
-                this.t(sender, e);
+                this.keyPressEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnKeyDownEvent(object sender, _DSftTreeEvents_KeyDownEvent e)
         {
-            if (this.u != null)
+            if (this.keyDownEventHandlers != null)
             {
-                this.u(sender, e);
+                this.keyDownEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnItemDeleted(object sender, _DSftTreeEvents_ItemDeletedEvent e)
         {
-            if (this.v != null)
+            if (this.itemDeletedHandlers != null)
             {
-                this.v(sender, e);
+                this.itemDeletedHandlers(sender, e);
             }
         }
         
         internal void RaiseOnItemDblClick(object sender, _DSftTreeEvents_ItemDblClickEvent e)
         {
-            if (this.w != null)
+            if (this.itemDblClickHandlers != null)
             {
-                this.w(sender, e);
+                this.itemDblClickHandlers(sender, e);
             }
         }
         
         internal void RaiseOnItemClickAgain(object sender, _DSftTreeEvents_ItemClickAgainEvent e)
         {
-            if (this.z != null)
+            if (this.itemClickAgainHandlers != null)
             {
-                this.z(sender, e);
+                this.itemClickAgainHandlers(sender, e);
             }
         }
         
         internal void RaiseOnItemClick(object sender, _DSftTreeEvents_ItemClickEvent e)
         {
-            if (this.aa != null)
+            if (this.itemClickHandlers != null)
             {
-                this.aa(sender, e);
+                this.itemClickHandlers(sender, e);
             }
         }
         
         internal void RaiseOnDragStarting(object sender, _DSftTreeEvents_DragStartingEvent e)
         {
-            if (this.ab != null)
+            if (this.dragStartingHandlers != null)
             {
-                this.ab(sender, e);
+                this.dragStartingHandlers(sender, e);
             }
         }
         
@@ -718,113 +718,113 @@ namespace AxSftTree
         /// </summary>
         internal void RaiseOnDblClick(object sender, System.EventArgs e)
         {
-            if ((this.ac != null))
+            if ((this.dblClickHandlers != null))
             {
-                this.ac(sender, e);
+                this.dblClickHandlers(sender, e);
             }
         }
         
         internal void RaiseOnColumnsReordered(object sender, System.EventArgs e)
         {
-            if ((this.ad != null))
+            if ((this.columnsReorderedHandlers != null))
             {
-                this.ad(sender, e);
+                this.columnsReorderedHandlers(sender, e);
             }
         }
         
         internal void RaiseOnColumnSize(object sender, System.EventArgs e)
         {
-            if ((this.ae != null))
+            if ((this.columnSizeHandlers != null))
             {
-                this.ae(sender, e);
+                this.columnSizeHandlers(sender, e);
             }
         }
         
         internal void RaiseOnClickEvent(object sender, System.EventArgs e)
         {
-            if ((this.af != null))
+            if ((this.clickEventHandlers != null))
             {
-                this.af(sender, e);
+                this.clickEventHandlers(sender, e);
             }
         }
         
         internal void RaiseOnCEKeyUp(object sender, _DSftTreeEvents_CEKeyUpEvent e)
         {
-            if (this.ag != null)
+            if (this.ceKeyUpHandlers != null)
             {
-                this.ag(sender, e);
+                this.ceKeyUpHandlers(sender, e);
             }
         }
         
         internal void RaiseOnCEKeyPress(object sender, _DSftTreeEvents_CEKeyPressEvent e)
         {
-            if (this.ah != null)
+            if (this.ceKeyPressHandlers != null)
             {
-                this.ah(sender, e);
+                this.ceKeyPressHandlers(sender, e);
             }
         }
         
         internal void RaiseOnCEKeyDown(object sender, _DSftTreeEvents_CEKeyDownEvent e)
         {
-            if (this.ai != null)
+            if (this.ceKeyDownHandlers != null)
             {
-                this.ai(sender, e);
+                this.ceKeyDownHandlers(sender, e);
             }
         }
         
         internal void RaiseOnCEClick(object sender, _DSftTreeEvents_CEClickEvent e)
         {
-            if (this.aj != null)
+            if (this.ceClickHandlers != null)
             {
-                this.aj(sender, e);
+                this.ceClickHandlers(sender, e);
             }
         }
         
         internal void RaiseOnCEChange(object sender, _DSftTreeEvents_CEChangeEvent e)
         {
-            if (this.ak != null)
+            if (this.ceChangeHandlers != null)
             {
-                this.ak(sender, e);
+                this.ceChangeHandlers(sender, e);
             }
         }
         
         internal void RaiseOnCaretChange(object sender, _DSftTreeEvents_CaretChangeEvent e)
         {
-            if (this.al != null)
+            if (this.caretChangeHandlers != null)
             {
-                this.al(sender, e);
+                this.caretChangeHandlers(sender, e);
             }
         }
         
         internal void RaiseOnAutoEndDragging(object sender, _DSftTreeEvents_AutoEndDraggingEvent e)
         {
-            if (this.am != null)
+            if (this.autoEndDraggingHandlers != null)
             {
-                this.am(sender, e);
+                this.autoEndDraggingHandlers(sender, e);
             }
         }
         
         internal void RaiseOnAutoDragging(object sender, _DSftTreeEvents_AutoDraggingEvent e)
         {
-            if (this.an != null)
+            if (this.autoDraggingHandlers != null)
             {
-                this.an(sender, e);
+                this.autoDraggingHandlers(sender, e);
             }
         }
         
         internal void RaiseOnAutoCancelDragging(object sender, System.EventArgs e)
         {
-            if ((this.ao != null))
+            if ((this.autoCancelDraggingHandlers != null))
             {
-                this.ao(sender, e);
+                this.autoCancelDraggingHandlers(sender, e);
             }
         }
         
         internal void RaiseOnAfterEdit(object sender, _DSftTreeEvents_AfterEditEvent e)
         {
-            if (this.ap != null)
+            if (this.afterEditHandlers != null)
             {
-                this.ap(sender, e);
+                this.afterEditHandlers(sender, e);
             }
         }
     }

@@ -100,75 +100,75 @@ namespace AxSftTree
             }
         }
 
-        private _DSftTreeEvents_VirtualItemEventHandler a;
-        private _DSftTreeEvents_TopChangeEventHandler b;
-        private _DSftTreeEvents_ToolTipVScrollEventHandler c;
-        private _DSftTreeEvents_ToolTipColumnEventHandler d;
-        private _DSftTreeEvents_ToolTipCellEventHandler f;
-        private _DSftTreeEvents_SortCompareEventHandler g;
-        private _DSftTreeEvents_PostEditEventHandler h;
-        private _DSftTreeEvents_OLEStartDragEventHandler i;
-        private _DSftTreeEvents_OLESetDataEventHandler j;
-        private _DSftTreeEvents_OLEGiveFeedbackEventHandler k;
-        private _DSftTreeEvents_OLEDragOverEventHandler l;
-        private _DSftTreeEvents_OLEDragDropEventHandler m;
-        private _DSftTreeEvents_OLECompleteDragEventHandler n;
-        private _DSftTreeEvents_OffsetChangeEventHandler o;
-        private _DSftTreeEvents_MouseUpEventHandler p;
-        private _DSftTreeEvents_MouseMoveEventHandler q;
-        private _DSftTreeEvents_MouseDownEventHandler r;
-        private _DSftTreeEvents_KeyUpEventHandler s;
-        private _DSftTreeEvents_KeyPressEventHandler t;
-        private _DSftTreeEvents_KeyDownEventHandler u;
-        private _DSftTreeEvents_ItemDeletedEventHandler v;
-        private _DSftTreeEvents_ItemDblClickEventHandler w;
-        private _DSftTreeEvents_ItemClickAgainEventHandler z;
-        private _DSftTreeEvents_ItemClickEventHandler aa;
-        private _DSftTreeEvents_DragStartingEventHandler ab;
-        private EventHandler ac;
-        private EventHandler ad;
-        private EventHandler ae;
-        private EventHandler af;
-        private _DSftTreeEvents_CEKeyUpEventHandler ag;
-        private _DSftTreeEvents_CEKeyPressEventHandler ah;
-        private _DSftTreeEvents_CEKeyDownEventHandler ai;
-        private _DSftTreeEvents_CEClickEventHandler aj;
-        private _DSftTreeEvents_CEChangeEventHandler ak;
-        private _DSftTreeEvents_CaretChangeEventHandler al;
-        private _DSftTreeEvents_AutoEndDraggingEventHandler am;
-        private _DSftTreeEvents_AutoDraggingEventHandler an;
-        private EventHandler ao;
-        private _DSftTreeEvents_AfterEditEventHandler ap;
+        private _DSftTreeEvents_VirtualItemEventHandler virtualItemHandlers;
+        private _DSftTreeEvents_TopChangeEventHandler topChangeHandlers;
+        private _DSftTreeEvents_ToolTipVScrollEventHandler toolTipVScrollHandlers;
+        private _DSftTreeEvents_ToolTipColumnEventHandler toolTipColumnHandlers;
+        private _DSftTreeEvents_ToolTipCellEventHandler toolTipCellHandlers;
+        private _DSftTreeEvents_SortCompareEventHandler sortCompareHandlers;
+        private _DSftTreeEvents_PostEditEventHandler postEditHandlers;
+        private _DSftTreeEvents_OLEStartDragEventHandler oleStartDragHandlers;
+        private _DSftTreeEvents_OLESetDataEventHandler oleSetDataHandlers;
+        private _DSftTreeEvents_OLEGiveFeedbackEventHandler oleGiveFeedbackHandlers;
+        private _DSftTreeEvents_OLEDragOverEventHandler oleDragOverHandlers;
+        private _DSftTreeEvents_OLEDragDropEventHandler oleDragDropHandlers;
+        private _DSftTreeEvents_OLECompleteDragEventHandler oleCompleteDragHandlers;
+        private _DSftTreeEvents_OffsetChangeEventHandler offsetChangeHandlers;
+        private _DSftTreeEvents_MouseUpEventHandler mouseUpEventHandlers;
+        private _DSftTreeEvents_MouseMoveEventHandler mouseMoveEventHandlers;
+        private _DSftTreeEvents_MouseDownEventHandler mouseDownEventHandlers;
+        private _DSftTreeEvents_KeyUpEventHandler keyUpEventHandlers;
+        private _DSftTreeEvents_KeyPressEventHandler keyPressEventHandlers;
+        private _DSftTreeEvents_KeyDownEventHandler keyDownEventHandlers;
+        private _DSftTreeEvents_ItemDeletedEventHandler itemDeletedHandlers;
+        private _DSftTreeEvents_ItemDblClickEventHandler itemDblClickHandlers;
+        private _DSftTreeEvents_ItemClickAgainEventHandler itemClickAgainHandlers;
+        private _DSftTreeEvents_ItemClickEventHandler itemClickHandlers;
+        private _DSftTreeEvents_DragStartingEventHandler dragStartingHandlers;
+        private EventHandler dblClickHandlers;
+        private EventHandler columnsReorderedHandlers;
+        private EventHandler columnSizeHandlers;
+        private EventHandler clickEventHandlers;
+        private _DSftTreeEvents_CEKeyUpEventHandler ceKeyUpHandlers;
+        private _DSftTreeEvents_CEKeyPressEventHandler ceKeyPressHandlers;
+        private _DSftTreeEvents_CEKeyDownEventHandler ceKeyDownHandlers;
+        private _DSftTreeEvents_CEClickEventHandler ceClickHandlers;
+        private _DSftTreeEvents_CEChangeEventHandler ceChangeHandlers;
+        private _DSftTreeEvents_CaretChangeEventHandler caretChangeHandlers;
+        private _DSftTreeEvents_AutoEndDraggingEventHandler autoEndDraggingHandlers;
+        private _DSftTreeEvents_AutoDraggingEventHandler autoDraggingHandlers;
+        private EventHandler autoCancelDraggingHandlers;
+        private _DSftTreeEvents_AfterEditEventHandler afterEditHandlers;
 
-        public event _DSftTreeEvents_VirtualItemEventHandler VirtualItem { [MethodImpl(MethodImplOptions.Synchronized)] add { a += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { a -= value; } }
-        public event _DSftTreeEvents_TopChangeEventHandler TopChange { [MethodImpl(MethodImplOptions.Synchronized)] add { b += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { b -= value; } }
-        public event _DSftTreeEvents_ToolTipVScrollEventHandler ToolTipVScroll { [MethodImpl(MethodImplOptions.Synchronized)] add { c += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { c -= value; } }
-        public event _DSftTreeEvents_ToolTipColumnEventHandler ToolTipColumn { [MethodImpl(MethodImplOptions.Synchronized)] add { d += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { d -= value; } }
-        public event _DSftTreeEvents_ToolTipCellEventHandler ToolTipCell { [MethodImpl(MethodImplOptions.Synchronized)] add { f += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { f -= value; } }
-        public event _DSftTreeEvents_SortCompareEventHandler SortCompare { [MethodImpl(MethodImplOptions.Synchronized)] add { g += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { g -= value; } }
-        public event _DSftTreeEvents_PostEditEventHandler PostEdit { [MethodImpl(MethodImplOptions.Synchronized)] add { h += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { h -= value; } }
-        public event _DSftTreeEvents_OLEStartDragEventHandler OLEStartDrag { [MethodImpl(MethodImplOptions.Synchronized)] add { i += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { i -= value; } }
-        public event _DSftTreeEvents_OLESetDataEventHandler OLESetData { [MethodImpl(MethodImplOptions.Synchronized)] add { j += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { j -= value; } }
-        public event _DSftTreeEvents_OLEGiveFeedbackEventHandler OLEGiveFeedback { [MethodImpl(MethodImplOptions.Synchronized)] add { k += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { k -= value; } }
-        public event _DSftTreeEvents_OLEDragOverEventHandler OLEDragOver { [MethodImpl(MethodImplOptions.Synchronized)] add { l += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { l -= value; } }
-        public event _DSftTreeEvents_OLEDragDropEventHandler OLEDragDrop { [MethodImpl(MethodImplOptions.Synchronized)] add { m += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { m -= value; } }
-        public event _DSftTreeEvents_OLECompleteDragEventHandler OLECompleteDrag { [MethodImpl(MethodImplOptions.Synchronized)] add { n += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { n -= value; } }
-        public event _DSftTreeEvents_OffsetChangeEventHandler OffsetChange { [MethodImpl(MethodImplOptions.Synchronized)] add { o += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { o -= value; } }
-        public event _DSftTreeEvents_MouseUpEventHandler MouseUpEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { p += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { p -= value; } }
-        public event _DSftTreeEvents_MouseMoveEventHandler MouseMoveEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { q += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { q -= value; } }
-        public event _DSftTreeEvents_MouseDownEventHandler MouseDownEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { r += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { r -= value; } }
-        public event _DSftTreeEvents_KeyUpEventHandler KeyUpEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { s += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { s -= value; } }
-        public event _DSftTreeEvents_KeyPressEventHandler KeyPressEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { t += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { t -= value; } }
-        public event _DSftTreeEvents_KeyDownEventHandler KeyDownEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { u += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { u -= value; } }
-        public event _DSftTreeEvents_ItemDeletedEventHandler ItemDeleted { [MethodImpl(MethodImplOptions.Synchronized)] add { v += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { v -= value; } }
-        public event _DSftTreeEvents_ItemDblClickEventHandler ItemDblClick { [MethodImpl(MethodImplOptions.Synchronized)] add { w += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { w -= value; } }
-        public event _DSftTreeEvents_ItemClickAgainEventHandler ItemClickAgain { [MethodImpl(MethodImplOptions.Synchronized)] add { z += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { z -= value; } }
-        public event _DSftTreeEvents_ItemClickEventHandler ItemClick { [MethodImpl(MethodImplOptions.Synchronized)] add { aa += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { aa -= value; } }
-        public event _DSftTreeEvents_DragStartingEventHandler DragStarting { [MethodImpl(MethodImplOptions.Synchronized)] add { ab += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { ab -= value; } }
-        public event EventHandler DblClick { [MethodImpl(MethodImplOptions.Synchronized)] add { ac += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { ac -= value; } }
-        public event EventHandler ColumnsReordered { [MethodImpl(MethodImplOptions.Synchronized)] add { ad += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { ad -= value; } }
-        public event EventHandler ColumnSize { [MethodImpl(MethodImplOptions.Synchronized)] add { ae += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { ae -= value; } }
-        public event EventHandler ClickEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { af += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { af -= value; } }
+        public event _DSftTreeEvents_VirtualItemEventHandler VirtualItem { [MethodImpl(MethodImplOptions.Synchronized)] add { virtualItemHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { virtualItemHandlers -= value; } }
+        public event _DSftTreeEvents_TopChangeEventHandler TopChange { [MethodImpl(MethodImplOptions.Synchronized)] add { topChangeHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { topChangeHandlers -= value; } }
+        public event _DSftTreeEvents_ToolTipVScrollEventHandler ToolTipVScroll { [MethodImpl(MethodImplOptions.Synchronized)] add { toolTipVScrollHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { toolTipVScrollHandlers -= value; } }
+        public event _DSftTreeEvents_ToolTipColumnEventHandler ToolTipColumn { [MethodImpl(MethodImplOptions.Synchronized)] add { toolTipColumnHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { toolTipColumnHandlers -= value; } }
+        public event _DSftTreeEvents_ToolTipCellEventHandler ToolTipCell { [MethodImpl(MethodImplOptions.Synchronized)] add { toolTipCellHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { toolTipCellHandlers -= value; } }
+        public event _DSftTreeEvents_SortCompareEventHandler SortCompare { [MethodImpl(MethodImplOptions.Synchronized)] add { sortCompareHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { sortCompareHandlers -= value; } }
+        public event _DSftTreeEvents_PostEditEventHandler PostEdit { [MethodImpl(MethodImplOptions.Synchronized)] add { postEditHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { postEditHandlers -= value; } }
+        public event _DSftTreeEvents_OLEStartDragEventHandler OLEStartDrag { [MethodImpl(MethodImplOptions.Synchronized)] add { oleStartDragHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { oleStartDragHandlers -= value; } }
+        public event _DSftTreeEvents_OLESetDataEventHandler OLESetData { [MethodImpl(MethodImplOptions.Synchronized)] add { oleSetDataHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { oleSetDataHandlers -= value; } }
+        public event _DSftTreeEvents_OLEGiveFeedbackEventHandler OLEGiveFeedback { [MethodImpl(MethodImplOptions.Synchronized)] add { oleGiveFeedbackHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { oleGiveFeedbackHandlers -= value; } }
+        public event _DSftTreeEvents_OLEDragOverEventHandler OLEDragOver { [MethodImpl(MethodImplOptions.Synchronized)] add { oleDragOverHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { oleDragOverHandlers -= value; } }
+        public event _DSftTreeEvents_OLEDragDropEventHandler OLEDragDrop { [MethodImpl(MethodImplOptions.Synchronized)] add { oleDragDropHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { oleDragDropHandlers -= value; } }
+        public event _DSftTreeEvents_OLECompleteDragEventHandler OLECompleteDrag { [MethodImpl(MethodImplOptions.Synchronized)] add { oleCompleteDragHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { oleCompleteDragHandlers -= value; } }
+        public event _DSftTreeEvents_OffsetChangeEventHandler OffsetChange { [MethodImpl(MethodImplOptions.Synchronized)] add { offsetChangeHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { offsetChangeHandlers -= value; } }
+        public event _DSftTreeEvents_MouseUpEventHandler MouseUpEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { mouseUpEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { mouseUpEventHandlers -= value; } }
+        public event _DSftTreeEvents_MouseMoveEventHandler MouseMoveEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { mouseMoveEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { mouseMoveEventHandlers -= value; } }
+        public event _DSftTreeEvents_MouseDownEventHandler MouseDownEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { mouseDownEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { mouseDownEventHandlers -= value; } }
+        public event _DSftTreeEvents_KeyUpEventHandler KeyUpEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { keyUpEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { keyUpEventHandlers -= value; } }
+        public event _DSftTreeEvents_KeyPressEventHandler KeyPressEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { keyPressEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { keyPressEventHandlers -= value; } }
+        public event _DSftTreeEvents_KeyDownEventHandler KeyDownEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { keyDownEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { keyDownEventHandlers -= value; } }
+        public event _DSftTreeEvents_ItemDeletedEventHandler ItemDeleted { [MethodImpl(MethodImplOptions.Synchronized)] add { itemDeletedHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { itemDeletedHandlers -= value; } }
+        public event _DSftTreeEvents_ItemDblClickEventHandler ItemDblClick { [MethodImpl(MethodImplOptions.Synchronized)] add { itemDblClickHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { itemDblClickHandlers -= value; } }
+        public event _DSftTreeEvents_ItemClickAgainEventHandler ItemClickAgain { [MethodImpl(MethodImplOptions.Synchronized)] add { itemClickAgainHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { itemClickAgainHandlers -= value; } }
+        public event _DSftTreeEvents_ItemClickEventHandler ItemClick { [MethodImpl(MethodImplOptions.Synchronized)] add { itemClickHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { itemClickHandlers -= value; } }
+        public event _DSftTreeEvents_DragStartingEventHandler DragStarting { [MethodImpl(MethodImplOptions.Synchronized)] add { dragStartingHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { dragStartingHandlers -= value; } }
+        public event EventHandler DblClick { [MethodImpl(MethodImplOptions.Synchronized)] add { dblClickHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { dblClickHandlers -= value; } }
+        public event EventHandler ColumnsReordered { [MethodImpl(MethodImplOptions.Synchronized)] add { columnsReorderedHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { columnsReorderedHandlers -= value; } }
+        public event EventHandler ColumnSize { [MethodImpl(MethodImplOptions.Synchronized)] add { columnSizeHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { columnSizeHandlers -= value; } }
+        public event EventHandler ClickEvent { [MethodImpl(MethodImplOptions.Synchronized)] add { clickEventHandlers += value; } [MethodImpl(MethodImplOptions.Synchronized)] remove { clickEventHandlers -= value; } }
     }
 
     public delegate void _DSftTreeEvents_VirtualItemEventHandler(object sender, _DSftTreeEvents_VirtualItemEvent e);

@@ -16,14 +16,14 @@ namespace AxSftTree
             {
                 // The delegate is combined into the backing field that the event-raising code
                 // invokes. Subscribing the same handler twice makes it run twice.
-                this.ag += value;
+                this.ceKeyUpHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
                 // Removing a handler that was never added leaves the field unchanged and does not
                 // throw.
-                this.ag -= value;
+                this.ceKeyUpHandlers -= value;
             }
         }
 
@@ -32,12 +32,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.ah += value;
+                this.ceKeyPressHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.ah -= value;
+                this.ceKeyPressHandlers -= value;
             }
         }
 
@@ -46,12 +46,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.ai += value;
+                this.ceKeyDownHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.ai -= value;
+                this.ceKeyDownHandlers -= value;
             }
         }
 
@@ -60,12 +60,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.aj += value;
+                this.ceClickHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.aj -= value;
+                this.ceClickHandlers -= value;
             }
         }
 
@@ -74,12 +74,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.ak += value;
+                this.ceChangeHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.ak -= value;
+                this.ceChangeHandlers -= value;
             }
         }
 
@@ -88,12 +88,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.al += value;
+                this.caretChangeHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.al -= value;
+                this.caretChangeHandlers -= value;
             }
         }
 
@@ -102,12 +102,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.am += value;
+                this.autoEndDraggingHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.am -= value;
+                this.autoEndDraggingHandlers -= value;
             }
         }
 
@@ -116,12 +116,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.an += value;
+                this.autoDraggingHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.an -= value;
+                this.autoDraggingHandlers -= value;
             }
         }
 
@@ -134,12 +134,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.ao += value;
+                this.autoCancelDraggingHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.ao -= value;
+                this.autoCancelDraggingHandlers -= value;
             }
         }
 
@@ -148,12 +148,12 @@ namespace AxSftTree
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             add
             {
-                this.ap += value;
+                this.afterEditHandlers += value;
             }
             [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.Synchronized)]
             remove
             {
-                this.ap -= value;
+                this.afterEditHandlers -= value;
             }
         }
 
