@@ -111,7 +111,7 @@ namespace SftTree
             try
             {
                 if (m_ConnectionPoint == null) return;
-                foreach (_DSftTreeEvents_SinkHelper h in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(h.m_dwCookie);
+                foreach (_DSftTreeEvents_SinkHelper sinkHelper in m_aEventSinkHelpers) m_ConnectionPoint.Unadvise(sinkHelper.m_dwCookie);
                 Marshal.ReleaseComObject(m_ConnectionPoint);
             }
             catch (System.Exception) { }

@@ -17,7 +17,7 @@ namespace SftTree {
             tmp0 = default(System.Runtime.InteropServices.UCOMIConnectionPoint);
             // These 16 bytes are the interface ID passed to FindConnectionPoint. The Guid(byte[])
             // constructor requires exactly 16 bytes and throws otherwise.
-            System.Guid tmp1 = new System.Guid(new byte[] {
+            System.Guid iid = new System.Guid(new byte[] {
                         2,
                         144,
                         187,
@@ -35,8 +35,8 @@ namespace SftTree {
                         212,
                         229});
             // The ID goes by ref because the interop signature declares it so. Nothing here reads
-            // tmp1 after the call.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref tmp1, out tmp0);
+            // iid after the call.
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref iid, out tmp0);
             // Every Advise and Unadvise below uses this stored point. It stays set until a removal
             // leaves no sinks at all.
             this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(tmp0));
