@@ -351,7 +351,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_RowPicture", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.get_RowPicture(index))));
+            return GetPictureFromIPicture(this.ocx.get_RowPicture(index));
         }
 
         public virtual void set_RowSelectForeColor(int index, uint param0)
@@ -376,7 +376,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_RowSelectForeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_RowSelectForeColor(index))));
+            return GetColorFromOleColor(this.ocx.get_RowSelectForeColor(index));
         }
 
         public virtual void set_RowSelectBackColor(int index, uint param0)
@@ -394,7 +394,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_RowSelectBackColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_RowSelectBackColor(index))));
+            return GetColorFromOleColor(this.ocx.get_RowSelectBackColor(index));
         }
 
         public virtual void set_RowBackColor(int index, uint param0)
@@ -412,7 +412,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_RowBackColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_RowBackColor(index))));
+            return GetColorFromOleColor(this.ocx.get_RowBackColor(index));
         }
 
         public virtual void set_RowForeColor(int index, uint param0)
@@ -430,7 +430,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_RowForeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_RowForeColor(index))));
+            return GetColorFromOleColor(this.ocx.get_RowForeColor(index));
         }
 
         public virtual void ClearRowHeaderPictures()
@@ -540,7 +540,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_ColumnPicture", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.get_ColumnPicture(colNum))));
+            return GetPictureFromIPicture(this.ocx.get_ColumnPicture(colNum));
         }
 
         public virtual void set_ColumnButtonRemainUp(short colNum, bool param0)
@@ -615,7 +615,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_CellPicture", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.get_CellPicture(index, colNum))));
+            return GetPictureFromIPicture(this.ocx.get_CellPicture(index, colNum));
         }
 
         public virtual void MakeColumnOptimal(short colNum)
@@ -726,7 +726,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_LabelPicture", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Image)(GetPictureFromIPicture(this.ocx.get_LabelPicture(index))));
+            return GetPictureFromIPicture(this.ocx.get_LabelPicture(index));
         }
 
         public virtual void set_ItemShown(int index, bool param0)
@@ -907,7 +907,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_CellSelectBackColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_CellSelectBackColor(index, colNum))));
+            return GetColorFromOleColor(this.ocx.get_CellSelectBackColor(index, colNum));
         }
 
         public virtual void set_CellSelectForeColor(int index, short colNum, uint param0)
@@ -925,7 +925,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_CellSelectForeColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_CellSelectForeColor(index, colNum))));
+            return GetColorFromOleColor(this.ocx.get_CellSelectForeColor(index, colNum));
         }
 
         public virtual void set_CellBackColor(int index, short colNum, uint param0)
@@ -943,7 +943,7 @@ namespace AxSftTree
             {
                 throw new InvalidActiveXStateException("get_CellBackColor", System.Windows.Forms.AxHost.ActiveXInvokeKind.MethodInvoke);
             }
-            return ((System.Drawing.Color)(GetColorFromOleColor(this.ocx.get_CellBackColor(index, colNum))));
+            return GetColorFromOleColor(this.ocx.get_CellBackColor(index, colNum));
         }
     }
 }

@@ -34,7 +34,7 @@ namespace AxSftTree
         {
             if ((this.ocx != null))
             {
-                return ((Font)(GetFontFromIFont(this.ocx.get_CellFont(index, colNum))));
+                return GetFontFromIFont(this.ocx.get_CellFont(index, colNum));
             }
             else
             {
@@ -62,7 +62,7 @@ namespace AxSftTree
         {
             if ((this.ocx != null))
             {
-                return ((Image)(GetPictureFromIPicture(this.ocx.get_ItemPicture(index))));
+                return GetPictureFromIPicture(this.ocx.get_ItemPicture(index));
             }
             else
             {
@@ -94,7 +94,7 @@ namespace AxSftTree
         {
             if ((this.ocx != null))
             {
-                return ((Color)(GetColorFromOleColor(this.ocx.get_CellForeColor(index, colNum))));
+                return GetColorFromOleColor(this.ocx.get_CellForeColor(index, colNum));
             }
             else
             {

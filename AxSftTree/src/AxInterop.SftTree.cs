@@ -396,10 +396,9 @@ namespace AxSftTree {
                     throw new AxHost.InvalidActiveXStateException("BackgroundPicture", AxHost.ActiveXInvokeKind.PropertyGet);
                 }
                 // The component hands back a COM picture, and AxHost.GetPictureFromIPicture turns
-                // it into a System.Drawing image. The cast to Image holds because that helper
-                // returns an Image. Two reads can yield two separate Image objects, so do not
-                // compare them by reference.
-                return ((Image)(AxHost.GetPictureFromIPicture(this.ocx.BackgroundPicture)));
+                // it into a System.Drawing image. Two reads can yield two separate Image objects,
+                // so do not compare them by reference.
+                return AxHost.GetPictureFromIPicture(this.ocx.BackgroundPicture);
             }
             set {
                 if ((this.ocx == null)) {

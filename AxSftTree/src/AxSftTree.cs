@@ -851,7 +851,7 @@ namespace AxSftTree
             // color as a uint. GetColorFromOleColor turns the control's value into a managed
             // color, so a get after a set does not return the type that went in. Callers that
             // round-trip a color must convert it back to an OLE value themselves.
-            return ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnBackColor(colNum))));
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnBackColor(colNum));
         }
 
         public virtual void set_ColumnForeColor(short colNum, uint param0)
@@ -871,7 +871,7 @@ namespace AxSftTree
             }
             // This follows the same rule as the back color getter: the OLE color is converted on
             // the way out only, and set_ColumnForeColor still expects a uint.
-            return ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnForeColor(colNum))));
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnForeColor(colNum));
         }
 
         public virtual void set_ColumnSelectBackColor(short colNum, uint param0)
@@ -891,7 +891,7 @@ namespace AxSftTree
             }
             // The selection back color is converted to a managed Color here, while
             // set_ColumnSelectBackColor takes the raw uint.
-            return ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnSelectBackColor(colNum))));
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnSelectBackColor(colNum));
         }
 
         public virtual void set_ColumnSelectForeColor(short colNum, uint param0)
@@ -911,7 +911,7 @@ namespace AxSftTree
             }
             // The selection fore color is converted to a managed Color here, while
             // set_ColumnSelectForeColor takes the raw uint.
-            return ((System.Drawing.Color)(System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnSelectForeColor(colNum))));
+            return System.Windows.Forms.AxHost.GetColorFromOleColor(this.ocx.get_ColumnSelectForeColor(colNum));
         }
 
         public virtual void set_ItemExpandable(int index, bool param0)

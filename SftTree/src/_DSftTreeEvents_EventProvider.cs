@@ -13,8 +13,6 @@ namespace SftTree {
         /// subscription, or the first one after the last removal released the point.
         /// </summary>
         private void Init() {
-            System.Runtime.InteropServices.UCOMIConnectionPoint tmp0;
-            tmp0 = default(System.Runtime.InteropServices.UCOMIConnectionPoint);
             // These 16 bytes are the interface ID passed to FindConnectionPoint. The Guid(byte[])
             // constructor requires exactly 16 bytes and throws otherwise.
             System.Guid iid = new System.Guid(new byte[] {
@@ -36,10 +34,9 @@ namespace SftTree {
                         229});
             // The ID goes by ref because the interop signature declares it so. Nothing here reads
             // iid after the call.
-            this.m_ConnectionPointContainer.FindConnectionPoint(ref iid, out tmp0);
             // Every Advise and Unadvise below uses this stored point. It stays set until a removal
             // leaves no sinks at all.
-            this.m_ConnectionPoint = ((System.Runtime.InteropServices.UCOMIConnectionPoint)(tmp0));
+            this.m_ConnectionPointContainer.FindConnectionPoint(ref iid, out this.m_ConnectionPoint);
             // The list is created together with the point because removing the last sink sets both
             // fields to null. Init replaces any earlier list, but it only runs when the point is
             // null.
@@ -63,20 +60,16 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
                 // Advise hands the sink to the control and returns a cookie. If Advise throws, the
                 // helper was never put in the list, so the list still matches the connections that
                 // exist.
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
                 // The cookie is the only key Unadvise accepts. Without it, this connection could
                 // not be dropped later.
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_VirtualItemDelegate = handler;
                 // Added only after Advise succeeded, so every list entry carries a cookie from a
                 // completed Advise.
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 // Sits in finally so the lock is released even when Init or Advise throws.
@@ -143,13 +136,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_TopChangeDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -197,13 +186,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ToolTipVScrollDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -250,13 +235,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ToolTipColumnDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -303,13 +284,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ToolTipCellDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -356,13 +333,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_SortCompareDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -409,13 +382,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_PostEditDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -462,13 +431,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OLEStartDragDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -515,13 +480,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OLESetDataDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -568,13 +529,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OLEGiveFeedbackDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -621,13 +578,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OLEDragOverDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -673,13 +626,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OLEDragDropDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -726,13 +675,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OLECompleteDragDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -778,13 +723,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_OffsetChangeDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -831,13 +772,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_MouseUpDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -883,13 +820,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_MouseMoveDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -935,13 +868,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_MouseDownDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -987,13 +916,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_KeyUpDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1039,13 +964,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_KeyPressDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1091,13 +1012,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_KeyDownDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1144,13 +1061,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ItemDeletedDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1196,13 +1109,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ItemDblClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1248,13 +1157,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ItemClickAgainDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1301,13 +1206,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ItemClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1354,13 +1255,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_DragStartingDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1406,13 +1303,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_DblClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1458,13 +1351,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ColumnsReorderedDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1510,13 +1399,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ColumnSizeDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1563,13 +1448,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_ClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1615,13 +1496,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_CEKeyUpDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1666,13 +1543,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_CEKeyPressDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1719,13 +1592,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_CEKeyDownDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1772,13 +1641,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_CEClickDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1824,13 +1689,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_CEChangeDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1876,13 +1737,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_CaretChangeDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1929,13 +1786,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_AutoEndDraggingDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -1980,13 +1833,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_AutoDraggingDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -2033,13 +1882,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_AutoCancelDraggingDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
@@ -2086,13 +1931,9 @@ namespace SftTree {
                     this.Init();
                 }
                 SftTree._DSftTreeEvents_SinkHelper sinkHelper = new SftTree._DSftTreeEvents_SinkHelper();
-                int tmp0holder;
-                tmp0holder = 0;
-                this.m_ConnectionPoint.Advise(((object)(sinkHelper)), out tmp0holder);
-                int tmp0 = tmp0holder;
-                sinkHelper.m_dwCookie = tmp0;
+                this.m_ConnectionPoint.Advise(sinkHelper, out sinkHelper.m_dwCookie);
                 sinkHelper.m_AfterEditDelegate = handler;
-                this.m_aEventSinkHelpers.Add(((object)(sinkHelper)));
+                this.m_aEventSinkHelpers.Add(sinkHelper);
             }
             finally {
                 System.Threading.Monitor.Exit(this);
