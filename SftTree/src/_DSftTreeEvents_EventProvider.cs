@@ -1979,8 +1979,8 @@ namespace SftTree {
         }
         
         /// <summary>
-        /// Runs Finalize directly, then tells the garbage collector not to run the finalizer again,
-        /// so a disposed provider is cleaned up once.
+        /// Runs Cleanup directly, as the finalizer does, then tells the garbage collector not to run
+        /// the finalizer again, so a disposed provider is cleaned up once.
         /// </summary>
         public void Dispose() {
             this.Cleanup();
