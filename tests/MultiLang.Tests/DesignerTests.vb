@@ -5,7 +5,7 @@ Imports System.ComponentModel.Design
 
 Partial Public Class HostTests
     ''' <summary>
-    ''' The forms-designer jobs (issue 8) as the user runs them from the tool window, on the host's
+    ''' The forms-designer jobs as the user runs them from the tool window, on the host's
     ''' designer windows; the HostTests harness drives the add-in.
     ''' </summary>
     Public Class DesignerTests
@@ -46,7 +46,7 @@ Partial Public Class HostTests
             Return CurrentProject.Languages.GetByLCID(7).ControlsColumn
         End Function
 
-        ''' <summary>Opens the project and rescans its controls through the Refresh button's menu (J11).</summary>
+        ''' <summary>Opens the project and rescans its controls through the Refresh button's menu.</summary>
         Private Sub Scan(ByVal name As String)
             H.Start(name)
             H.SelectProject()
@@ -56,7 +56,7 @@ Partial Public Class HostTests
             Pump()
         End Sub
 
-        ''' <summary>Adds German to the project through the toolbar (J29).</summary>
+        ''' <summary>Adds German to the project through the toolbar.</summary>
         Private Sub AddGerman()
             H.Reply(Of frmAddLanguage)(Sub(f)
                                            f.LangList.SelectedLcId = 7
@@ -66,7 +66,7 @@ Partial Public Class HostTests
             Pump()
         End Sub
 
-        ''' <summary>Clicks the German cell of the control's Text, which opens the designer in German, and types the text (J14).</summary>
+        ''' <summary>Clicks the German cell of the control's Text, which opens the designer in German, and types the text.</summary>
         Private Sub Translate(ByVal control As String, ByVal text As String)
             H.Click(H.Tool.stControls, Row(control, "Text"), German())
             Pump()
@@ -128,7 +128,7 @@ Partial Public Class HostTests
         End Function
 
         <Theory, InlineData("VbApp", "Button1", "Label1"), InlineData("CsApp", "button1", "label1")>
-        Public Sub J11_ControlsScan_ListsEachFormsControlsAndTheirTexts(ByVal name As String, ByVal button As String, ByVal label As String)
+        Public Sub ControlsScan_ListsEachFormsControlsAndTheirTexts(ByVal name As String, ByVal button As String, ByVal label As String)
             Scan(name)
             Dim g As AxSftTree.AxSftTree = H.Tool.stControls
             Assert.Equal("Greet", g.get_CellText(Row(button, "Text"), 3))
@@ -137,7 +137,7 @@ Partial Public Class HostTests
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
-        ''' <summary>Sets "Scan Init Comp" in Project Properties, with "Always rescan controls" off, and rescans through the Refresh button's menu (J10, J11).</summary>
+        ''' <summary>Sets "Scan Init Comp" in Project Properties, with "Always rescan controls" off, and rescans through the Refresh button's menu.</summary>
         Private Sub Rescan(ByVal initComp As Boolean, ByVal key As String)
             H.Reply(Of frmProjectProperties)(Sub(f)
                                                  f.PrjProps.chkScanInitComp.Checked = initComp
@@ -151,7 +151,7 @@ Partial Public Class HostTests
         End Sub
 
         <Fact>
-        Public Sub J11_ScanningInitializeComponent_ListsTheFormsControls()
+        Public Sub ScanningInitializeComponent_ListsTheFormsControls()
             Scan("VbApp")
             Rescan(True, "RescanControls")
             Assert.Equal("Greet", H.Tool.stControls.get_CellText(Row("Button1", "Text"), 3))
@@ -159,7 +159,7 @@ Partial Public Class HostTests
         End Sub
 
         <Fact>
-        Public Sub J11_AProjectScannedThroughInitializeComponent_ReopensWithTheFormsName()
+        Public Sub AProjectScannedThroughInitializeComponent_ReopensWithTheFormsName()
             Scan("VbApp")
             Rescan(True, "RescanControls")
             H.Restart()
@@ -171,7 +171,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp", "Button1"), InlineData("CsApp", "button1")>
-        Public Sub J14_ATranslationTypedForAButton_ReachesTheDesignerForThatCulture(ByVal name As String, ByVal button As String)
+        Public Sub ATranslationTypedForAButton_ReachesTheDesignerForThatCulture(ByVal name As String, ByVal button As String)
             Scan(name)
             AddGerman()
             Translate(button, "Grüßen")
@@ -184,7 +184,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp", "Label1"), InlineData("CsApp", "label1")>
-        Public Sub J17_SpaceOnAProperty_UnmarksAndMarksItForTranslation(ByVal name As String, ByVal label As String)
+        Public Sub SpaceOnAProperty_UnmarksAndMarksItForTranslation(ByVal name As String, ByVal label As String)
             Scan(name)
             Dim sql As String = "SELECT Selected FROM Properties WHERE Name = '" & label & ".Text'"
             Assert.True(CBool(H.Db(sql)))
@@ -197,7 +197,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp"), InlineData("CsApp")>
-        Public Sub J32_J33_LanguageCombo_SwitchesTheDesigner_AndAllNeutralResetsEveryDesigner(ByVal name As String)
+        Public Sub LanguageCombo_SwitchesTheDesigner_AndAllNeutralResetsEveryDesigner(ByVal name As String)
             Scan(name)
             AddGerman()
             Designer(name)
@@ -215,7 +215,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp", "Button1", False), InlineData("VbApp", "Button1", True), InlineData("CsApp", "button1", False), InlineData("CsApp", "button1", True)>
-        Public Sub J34_Export_WritesTheGermanTranslationIntoFormDeResx(ByVal name As String, ByVal button As String, ByVal quick As Boolean)
+        Public Sub Export_WritesTheGermanTranslationIntoFormDeResx(ByVal name As String, ByVal button As String, ByVal quick As Boolean)
             Scan(name)
             AddGerman()
             Translate(button, "Grüßen")
@@ -230,7 +230,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp", "Form1.vb", "Sub ml_UpdateControls"), InlineData("CsApp", "Form1.cs", "void ml_UpdateControls")>
-        Public Sub J35_AlternativeSupport_AddsAndRemovesMlUpdateControls(ByVal name As String, ByVal form As String, ByVal method As String)
+        Public Sub AlternativeSupport_AddsAndRemovesMlUpdateControls(ByVal name As String, ByVal form As String, ByVal method As String)
             Scan(name)
             AddGerman()
             H.Reply(Of frmProjectProperties)(Sub(f)
@@ -252,7 +252,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp", "Button1"), InlineData("CsApp", "button1")>
-        Public Sub J36_Compare_MarksACellThatDiffersFromTheResx(ByVal name As String, ByVal button As String)
+        Public Sub Compare_MarksACellThatDiffersFromTheResx(ByVal name As String, ByVal button As String)
             Scan(name)
             AddGerman()
             WriteResx("Form1.de.resx", button & ".Text", "Hallo")
@@ -265,7 +265,7 @@ Partial Public Class HostTests
         End Sub
 
         <Fact>
-        Public Sub J36_CompareAfterAnInitializeComponentScan_MarksTheEditedCell()
+        Public Sub CompareAfterAnInitializeComponentScan_MarksTheEditedCell()
             Scan("VbApp")
             Rescan(True, "RescanControls")
             AddGerman()
@@ -278,7 +278,7 @@ Partial Public Class HostTests
         End Sub
 
         <Theory, InlineData("VbApp", "Button1"), InlineData("CsApp", "button1")>
-        Public Sub J37_Import_BringsAValueFromFormFrResxIntoTheGrid(ByVal name As String, ByVal button As String)
+        Public Sub Import_BringsAValueFromFormFrResxIntoTheGrid(ByVal name As String, ByVal button As String)
             Scan(name)
             WriteResx("Form1.fr.resx", button & ".Text", "Saluer")
             H.Reply(Of frmImportFromResX)(Sub(f) f.btImport.PerformClick())

@@ -3,7 +3,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Runtime.ExceptionServices
 
-' Excel export and import (J41, J42) through frmExcel's wizard and its own DoExport/DoImport; Excel is the stand-in beside the add-in.
+' Excel export and import through frmExcel's wizard and its own DoExport/DoImport; Excel is the stand-in beside the add-in.
 Public Class ExcelTests
     Implements IDisposable
 

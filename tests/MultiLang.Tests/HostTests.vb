@@ -251,7 +251,7 @@ Public Class HostTests
         NoErrors()
     End Sub
 
-    ''' <summary>Opens the project, marks the strings for translation (J16) and adds German (J29).</summary>
+    ''' <summary>Opens the project, marks the strings for translation and adds German.</summary>
     Private Sub Prepare(ByVal ParamArray marked As String())
         SelectProject()
         Tool.Tabber.SelectedTab = Tool.tpSource

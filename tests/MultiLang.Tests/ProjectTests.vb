@@ -1,8 +1,8 @@
 Imports System.IO
 
 ''' <summary>
-''' Opening a project without a database template (J6), the languages a project gets (J29, J31) and
-''' a source text typed in the Current Text column (J15), through the tool window.
+''' Opening a project without a database template, the languages a project gets and
+''' a source text typed in the Current Text column, through the tool window.
 ''' </summary>
 Partial Public Class HostTests
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 ''' <summary>
-''' Runtime language switching support (J38) and the select-language dialog (J39) added to the VB
+''' Runtime language switching support and the select-language dialog added to the VB
 ''' test project through the tool window, with Setup's paths at the templates shipped beside the add-in.
 ''' </summary>
 Partial Public Class HostTests
@@ -11,7 +11,7 @@ Partial Public Class HostTests
     End Function
 
     <Fact>
-    Public Sub J38_RuntimeSwitchingSupport_AddsTheMlRuntimeProject_AReference_AndTheHandler()
+    Public Sub RuntimeSwitchingSupport_AddsTheMlRuntimeProject_AReference_AndTheHandler()
         Start("VbApp")
         AddInSettings.VB2003MLRuntimeTemplate = Templates(Path.Combine("VB_MLRuntime", "MlRuntime.vbproj"))
         Dim dte As EnvDTE.DTE = CType(D.P, EnvDTE.DTE)
@@ -32,7 +32,7 @@ Partial Public Class HostTests
     End Sub
 
     <Fact>
-    Public Sub J39_SelectLanguageDialog_IsAdded_AndShownFromSubMain()
+    Public Sub SelectLanguageDialog_IsAdded_AndShownFromSubMain()
         Start("VbApp")
         AddInSettings.VBLangSelectTemplate = Templates("SelectLanguage.vb")
         Dim dte As EnvDTE.DTE = CType(D.P, EnvDTE.DTE)
