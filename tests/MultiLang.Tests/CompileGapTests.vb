@@ -1,5 +1,5 @@
-''' <summary>Rules of the add-in's own parts that were missing from it.</summary>
-Public Class CompileGapTests
+''' <summary>The language list control and the licence editor.</summary>
+Public Class LanguageListAndLicenseEditorTests
     <Fact>
     Public Sub LanguageList_SelectsByLcid()
         Using list As New ctlLanguageList2
