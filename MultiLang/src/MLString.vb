@@ -26,7 +26,7 @@ Module MLString
 
     Public Function ml_string(ByVal StringID As Integer, Optional ByVal Text As String = "") As String
         ' A missing key yields Nothing rather than an error.
-        Return CStr(ResMgr.GetString(StringID.ToString))
+        Return ResMgr.GetString(StringID.ToString)
     End Function
 
 
@@ -36,7 +36,7 @@ Module MLString
     '
     '=======================================================================
     Public Function ml_resource(ByVal StringID As Integer) As String
-        Return CStr(ResMgr.GetString(StringID.ToString))
+        Return ResMgr.GetString(StringID.ToString)
     End Function
 
 End Module

@@ -18,7 +18,7 @@ Public Class frmImportFromResX
 
 
         'Add any initialization after the InitializeComponent() call
-        HelpProvider1.HelpNamespace = CType(AddInSettings.HelpFileName, String)
+        HelpProvider1.HelpNamespace = AddInSettings.HelpFileName
         AddHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
 
     End Sub
@@ -175,7 +175,7 @@ Public Class frmImportFromResX
     Private Sub btHelp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btHelp.Click
         Try
             ' Opens the topic set as the form's help keyword.
-            Help.ShowHelp(Me, CType(AddInSettings.HelpFileName, String), HelpProvider1.GetHelpKeyword(Me))
+            Help.ShowHelp(Me, AddInSettings.HelpFileName, HelpProvider1.GetHelpKeyword(Me))
         Catch ex As Exception
             Dim MyErr As New frmError
             MyErr.ShowError(ex, "Unhandled error")

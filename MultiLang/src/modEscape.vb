@@ -38,10 +38,10 @@ Module modEscape
                         Case "0"c
                             Result.Append(Chr(0))
                         Case "x"c
-                            While i < InputString.Length AndAlso System.Uri.IsHexDigit(CChar(InputString.Chars(i)))
+                            While i < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i))
                                 Dim n As Integer
                                 n = 1
-                                While n < 4 AndAlso i + n < InputString.Length AndAlso System.Uri.IsHexDigit(CChar(InputString.Chars(i + n)))
+                                While n < 4 AndAlso i + n < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i + n))
                                     n = n + 1
                                 End While
                                 Dim hexString As String = InputString.Substring(i, n)
@@ -119,10 +119,10 @@ Module modEscape
                                 Result.Append(Chr(CLng("&O" & octalString)))
                             End While
                         Case "x"c, "X"c
-                            While i < InputString.Length AndAlso System.Uri.IsHexDigit(CChar(InputString.Chars(i)))
+                            While i < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i))
                                 Dim n As Integer
                                 n = 1
-                                While n < 4 AndAlso i + n < InputString.Length AndAlso System.Uri.IsHexDigit(CChar(InputString.Chars(i + n)))
+                                While n < 4 AndAlso i + n < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i + n))
                                     n = n + 1
                                 End While
                                 Dim hexString As String = InputString.Substring(i, n)
