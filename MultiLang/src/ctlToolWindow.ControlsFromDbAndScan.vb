@@ -192,11 +192,11 @@ Partial Public Class ctlToolWindow
             ' dependent. The top level is sorted afterwards.
             While index >= 0
                 If .DependentCount(index, 0) > 1 Then
-                    .SortDependents(index, 0, CType(10, SftTree.SftTreeSortTypeConstants))
+                    .SortDependents(index, 0, SftTree.SftTreeSortTypeConstants.sortSftTreeAscItemDataString)
                 End If
                 index = index - 1
             End While
-            .SortDependents(-1, 0, CType(0, SftTree.SftTreeSortTypeConstants))
+            .SortDependents(-1, 0, SftTree.SftTreeSortTypeConstants.sortSftTreeAscending)
 
             'restore expanded status
             Dim iIndex As Integer

@@ -490,10 +490,10 @@ Partial Public Class ctlToolWindow
 			' Sort shared events
 			For Index = .ListCount - 1 To 0 Step -1
 				If .get_DependentCount(Index, 0) > 1 Then
-					.SortDependents(Index, 0, 10)
+					.SortDependents(Index, 0, SftTree.SftTreeSortTypeConstants.sortSftTreeAscItemDataString)
 				End If
 			Next Index
-			.SortDependents(-1, 0, 0)
+			.SortDependents(-1, 0, SftTree.SftTreeSortTypeConstants.sortSftTreeAscending)
 			.RecalcHorizontalExtent()
 			.BulkUpdate = False
 			.Refresh()
