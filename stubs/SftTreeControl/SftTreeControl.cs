@@ -489,9 +489,9 @@ namespace SftTreeControl
             short s = Shift(e.Modifiers);
             string text = editor.Text;
             Raise(k => k.CEKeyDown(ref key, s, i, editCol, text));
-            if (key != 0 && key != 13 && key != 27) return;
+            if (key != 0 && key != (int)Keys.Enter && key != (int)Keys.Escape) return;
             e.Handled = e.SuppressKeyPress = true;
-            if (key != 0) EndEdit(key == 13);
+            if (key != 0) EndEdit(key == (int)Keys.Enter);
         }
     }
 }
