@@ -30,8 +30,8 @@ Public Class ExcelTests
         End Try
     End Sub
 
-    Private Shared Sub GoTo_(frm As frmExcel, stepNo As Integer)
-        Run(frm, "SetStep", [Enum].ToObject(GetType(frmExcel).GetNestedType("enumSteps", BindingFlags.NonPublic), stepNo))
+    Private Shared Sub GoTo_(frm As frmExcel, stepName As String)
+        Run(frm, "SetStep", [Enum].Parse(GetType(frmExcel).GetNestedType("enumSteps", BindingFlags.NonPublic), stepName))
     End Sub
 
     ' The wizard inside ShowExcelDialog (which starts Excel), step by step as Next goes, then Start's DoExport or DoImport.
@@ -40,12 +40,12 @@ Public Class ExcelTests
         AddHandler frm.Shown, Sub()
                                   Try
                                       If import Then frm.optImport.Checked = True Else frm.optExport.Checked = True
-                                      GoTo_(frm, 1)
+                                      GoTo_(frm, "stepFile")
                                       frm.txtFilename.Text = ""
                                       Assert.False(frm.btNext.Enabled)
                                       frm.txtFilename.Text = xls
                                       Assert.True(frm.btNext.Enabled)
-                                      GoTo_(frm, 2)
+                                      GoTo_(frm, "stepWorksheet")
                                       If Not import Then
                                           frm.cboWorksheet.Text = ""
                                           Assert.False(frm.btNext.Enabled)
@@ -53,9 +53,9 @@ Public Class ExcelTests
                                       End If
                                       Assert.Equal("App", frm.cboWorksheet.Text)
                                       Assert.True(frm.btNext.Enabled)
-                                      GoTo_(frm, 3)
+                                      GoTo_(frm, "stepLanguages")
                                       Assert.True(frm.btNext.Enabled)
-                                      GoTo_(frm, 4)
+                                      GoTo_(frm, "stepProgress")
                                       Run(frm, If(import, "DoImport", "DoExport"))
                                   Catch ex As Exception
                                       err = ex
