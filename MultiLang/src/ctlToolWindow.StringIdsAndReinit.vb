@@ -407,7 +407,7 @@ Partial Public Class ctlToolWindow
                     ' Root and component nodes get only name, level, data and picture.
                     Case enumNodeType.ntRootComponent
                     Case enumNodeType.ntComponent
-                    Case enumNodeType.ntControl
+                    Case enumNodeType.ntControl, enumNodeType.ntChildObject
                         .set_CellText(i, eColumnsControls.colControlType, ControlsReinitArray(i).ControlType)
                     Case enumNodeType.ntSimpleProperty, enumNodeType.ntStringArrayElement
                         If AddInSettings.ShowCheckBoxesInControlsTab Then .set_CellPicture(i, eColumnsControls.colUseString, mPicChecked)

@@ -279,6 +279,9 @@ Public Class HostTests
         Assert.Equal({c + 1, s + 1}, {CInt(Tool.stControls.Columns), CInt(Tool.stSource.Columns)})
         Assert.Equal(7, CurrentProject.Languages.GetBySourceColumn(s).CultureInfo.LCID)
         Assert.Equal("German", Db("SELECT LanguageName FROM Languages WHERE LanguageID = 7"))
+        ' The rebuilt Controls grid keeps each control's class name.
+        Dim button As Integer = Enumerable.Range(0, Tool.stControls.ListCount).First(Function(i) Tool.stControls.get_CellText(i, eColumnsControls.colControl) = "Button1")
+        Assert.Equal("Button", Tool.stControls.get_CellText(button, eColumnsControls.colControlType))
         NoErrors()
     End Sub
 
