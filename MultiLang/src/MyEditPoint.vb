@@ -256,9 +256,10 @@ Public Class MyEditPoint
         Dim ch As Char
         mEpStringStart = CurrentPosition
         While Not mEp.AtEndOfDocument
-            While EOL
+            While EOL AndAlso mLineNumber < mEp.Parent.EndPoint.Line
                 NextLine()
             End While
+            If EOL Then Exit While
             ch = GetChar()
             If ch = """" Then
                 If Peek() = """" Then Skip() Else Exit While
@@ -280,6 +281,7 @@ Public Class MyEditPoint
         While Not mEp.AtEndOfDocument
             NextOffset = CodeLine.IndexOf(Pattern, Offset)
             If NextOffset = -1 Then
+                If mLineNumber >= mEp.Parent.EndPoint.Line Then Offset = LineLength : Exit While
                 NextLine()
                 NextOffset = CodeLine.IndexOf(Pattern, Offset)
             Else
@@ -297,7 +299,7 @@ Public Class MyEditPoint
         Offset = LineLength
         ' Keeps following lines that end in "_", so a comment or directive continued that way is
         ' consumed whole.
-        While CodeLine(LineLength - 1) = "_"c
+        While LineLength > 0 AndAlso CodeLine(LineLength - 1) = "_"c
             If mEp.AtEndOfDocument Then Exit While
             NextLine()
             Offset = LineLength
