@@ -324,7 +324,7 @@ Public Class SubStringInfo
               Case "x"c
                 ' As with octal, hex digits left after one group start another group.
                 While (iIdxStr < InputString.Length AndAlso [Uri].IsHexDigit(InputString.Chars(iIdxStr)))
-                  For iIdx2 = 1 To maxHexDigitsAccepted
+                  For iIdx2 = 1 To maxHexDigitsAccepted - 1
                     If (iIdxStr + iIdx2) >= InputString.Length OrElse Not [Uri].IsHexDigit(InputString.Chars(iIdxStr + iIdx2)) Then Exit For
                   Next
                   sHexStr = InputString.Substring(iIdxStr, iIdx2)
