@@ -72,7 +72,12 @@ Public Class TransparentPicture
            " Content to Embedded Resource.")
       End If
 
-      objIPictureDisp = GetTransparentIPictureDispFromImage(objImage)
+      Try
+          objIPictureDisp = GetTransparentIPictureDispFromImage(objImage)
+      Finally
+          objImage.Dispose()
+          resourceStream.Dispose()
+      End Try
 
       Return objIPictureDisp
   End Function
