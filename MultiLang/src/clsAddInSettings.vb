@@ -378,6 +378,7 @@ Friend Class clsAddInSettings
         ' on the next load it falls back to the thread's current UI culture.
         key.SetValue("UiLanguage", mUiCulture.Name)
         key.SetValue("UiLanguageMode", CInt(mUiLanguageMode))
+        key.Close()
 
     End Sub
     Public Sub LoadFromRegistry()
@@ -437,6 +438,7 @@ Friend Class clsAddInSettings
         Else
             mUiCulture = New CultureInfo(uiCultureTmp)
         End If
+        key.Close()
 
     End Sub
 End Class
