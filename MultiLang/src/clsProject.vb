@@ -1357,7 +1357,7 @@ Friend Class clsProject
             End With
             Tbl.Columns.Append(Col)
 
-            mPdbConnection.Execute("UPDATE Properties SET Selected = 0")
+            mPdbConnection.Execute("UPDATE Properties SET Hidden = 0")
         End If
 
         Col = Nothing

@@ -13,10 +13,17 @@ Public Class DatabaseTests
     <Fact>
     Public Sub TemplateDatabase_IsUpgradedToTheCurrentVersion()
         Dim prj As clsProject = Db.Open()
+        ' A property stored in the old format stays selected for translation.
+        Dim cmd As New ADODB.Command With {.ActiveConnection = prj.Pdb, .CommandText = "INSERT INTO Properties (Component, Name, StringID) VALUES (?, ?, ?)"}
+        For Each v As Object In {"Form1", "Text", 1}
+            cmd.Parameters.Append(cmd.CreateParameter(Value:=v))
+        Next
+        cmd.Execute()
         prj.CheckDatabaseVersion()
         Dim version As Integer
         Assert.True(prj.GetNumAttribute("DatabaseVersion", version))
         Assert.Equal(11, version)
+        Assert.True(CBool(prj.Pdb.Execute("SELECT Selected FROM Properties").Fields(0).Value))
         ' Every table and column of the data model answers a query.
         For Each sql As String In {
             "SELECT Name, TextValue, NumValue FROM GeneralAttributes",
