@@ -105,6 +105,7 @@ Public Class MyCultureInfo
         ' Converting to Integer rounds the point size, so 8.25 is stored as 8.
         Dim size As Integer = mFont.Size
         Key.SetValue(s & "size", size)
+        Key.Close()
     End Sub
     Private Function GetStoredLanguageFont()
         Dim s As String = mCultureInfo.LCID
@@ -122,6 +123,7 @@ Public Class MyCultureInfo
             End Try
             mFont = New Font(FontName, size)
         End If
+        Key.Close()
     End Function
 End Class
 ''' <summary>
@@ -341,6 +343,7 @@ Public Class MyCultureInfoCollection
             AddLCID(rs.Fields("LanguageID").Value)
             rs.MoveNext()
         Loop
+        rs.Close()
     End Sub
 
 End Class
