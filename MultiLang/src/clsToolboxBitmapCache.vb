@@ -28,13 +28,17 @@ Public Class clsToolboxBitmapCache
             Dim bmp As Byte()
             bmp = rs.Fields("ToolboxBitmap").GetChunk(Size)
             bmpStream.Write(bmp, 0, Size)
+            bmpStream.Position = 0
             Dim Bmp1616 As Bitmap = New Bitmap(bmpStream)
             Dim IPic As stdole.StdPicture = OLECvt.ToOLEPic(Bmp1616)
+            Bmp1616.Dispose()
+            bmpStream.Dispose()
             ' ProgID must be unique across rows. Hashtable.Add raises on a repeated key, which
             ' ends construction.
             Cache.Add(ProgID, IPic)
             rs.MoveNext()
         Loop
+        rs.Close()
 
     End Sub
 
@@ -81,22 +85,24 @@ Public Class clsToolboxBitmapCache
                     Try
                         Dim A As System.Reflection.Assembly = _
                             System.Reflection.Assembly.GetAssembly(CompType)
-                        Dim Str As IO.Stream = _
+                        Using Str As IO.Stream = _
                             A.GetManifestResourceStream(ProgID & ".bmp")
-                        If Not Str Is Nothing Then
-                            Dim Bmp As New Bitmap(Str)
-                            If Not Bmp Is Nothing Then
-                                gotit = True
-                                ' The bottom-left pixel (0,15) is taken as the background colour.
-                                ' A bitmap shorter than 16 pixels makes GetPixel raise, which is
-                                ' caught and leaves no picture.
-                                Dim Col As Color = Bmp.GetPixel(0, 15)
-                                Bmp.MakeTransparent(Col)
-                                Grap.Clear(Color.White)
-                                Grap.DrawImage(Bmp, 1, 0)
-                                Bmp16 = Bmp1716
+                            If Not Str Is Nothing Then
+                                Using Bmp As New Bitmap(Str)
+                                    If Not Bmp Is Nothing Then
+                                        gotit = True
+                                        ' The bottom-left pixel (0,15) is taken as the background colour.
+                                        ' A bitmap shorter than 16 pixels makes GetPixel raise, which is
+                                        ' caught and leaves no picture.
+                                        Dim Col As Color = Bmp.GetPixel(0, 15)
+                                        Bmp.MakeTransparent(Col)
+                                        Grap.Clear(Color.White)
+                                        Grap.DrawImage(Bmp, 1, 0)
+                                        Bmp16 = Bmp1716
+                                    End If
+                                End Using
                             End If
-                        End If
+                        End Using
                     Catch
                         gotit = False
                     End Try

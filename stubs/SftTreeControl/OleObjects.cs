@@ -1,4 +1,4 @@
-// Stand-in for the OLE picture and font objects (stdole.StdPicture/IPictureDisp, stdole.StdFont) that AxHost's conversions make on Windows: they hold System.Drawing objects.
+// Stand-in for the OLE picture and font objects (stdole.StdPicture/IPictureDisp, stdole.StdFont) that AxHost's conversions make on Windows: like those, they hold their own copy of the System.Drawing object, so the caller may dispose it.
 using System;
 using stdole;
 
@@ -6,7 +6,7 @@ namespace SftTreeControl
 {
     public class OlePicture : StdPicture, IPictureDisp
     {
-        public OlePicture(System.Drawing.Image image) { Image = image; }
+        public OlePicture(System.Drawing.Image image) { Image = (System.Drawing.Image)image.Clone(); }
         public System.Drawing.Image Image { get; }
         public int Width => (int)(Image.Width * 2540 / Image.HorizontalResolution);
         public int Height => (int)(Image.Height * 2540 / Image.VerticalResolution);
