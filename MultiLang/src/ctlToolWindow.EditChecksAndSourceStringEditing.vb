@@ -666,6 +666,12 @@ Partial Public Class ctlToolWindow
             ' The user has chosen to modify only this occurrence
             SourceInfo.StringID = CurrentProject.CloneStringId(SourceInfo.StringID)
             uctlSource.set_CellText(Index, 1, CStr(SourceInfo.StringID))
+            Dim Cmd As New ADODB.Command
+            Cmd.ActiveConnection = CurrentProject.Pdb
+            Cmd.CommandText = "UPDATE SourceScanResults SET StringID = ? WHERE SourceScanID = ?"
+            Cmd.Parameters.Append(Cmd.CreateParameter("StringID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , SourceInfo.StringID))
+            Cmd.Parameters.Append(Cmd.CreateParameter("SourceScanID", ADODB.DataTypeEnum.adInteger, ADODB.ParameterDirectionEnum.adParamInput, , SourceInfo.SourceScanID))
+            Cmd.Execute()
 
             Pit = GetPit(SourceInfo.ComponentName)
 
