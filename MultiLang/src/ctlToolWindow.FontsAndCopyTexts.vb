@@ -451,7 +451,7 @@ Partial Public Class ctlToolWindow
                             ' node. An i of -1 means the component was not found in the tree.
                             IndexForComponentInControlsTree(CopyInfo.ComponentName, i)
                             If i = -1 Then
-                                FirstEntry = -1
+                                FirstEntry = 0
                                 LastEntry = -1
                             Else
                                 FirstEntry = stControls.FirstDependent(i)
@@ -520,7 +520,7 @@ Partial Public Class ctlToolWindow
                                 ' component's node in the source tree.
                                 IndexForComponentInSourceCodeTree(CopyInfo.ComponentName, i, SubIndex)
                                 If i = -1 Then
-                                    FirstEntry = -1
+                                    FirstEntry = 0
                                     LastEntry = -1
                                 Else
                                     FirstEntry = stSource.FirstDependent(i)
@@ -725,6 +725,7 @@ Partial Public Class ctlToolWindow
                             ' UpdateLanguageColumnsForCtrl runs, and is cleared right after it.
                             Me.rsTexts = CurrentProject.Pdb.Execute("SELECT * FROM GeneralTexts WHERE StringID = " & StringID)
                             UpdateLanguageColumnsForCtrl(StringID, Me.MouseClickIndex, True)
+                            Me.rsTexts.Close()
                             Me.rsTexts = Nothing
                             ' Update all columns for any other occurrences of this control
                             ' If its to be applied to all occurrences that is handled in the language string update
