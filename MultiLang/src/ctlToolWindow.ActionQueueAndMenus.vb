@@ -95,6 +95,7 @@ Partial Public Class ctlToolWindow
 									I += 1
 									oRecordset.MoveNext()
 								Loop
+								oRecordset.Close()
 								oRecordset = Nothing
 
 								' Only the property names marked Selected for this pit are passed
