@@ -584,7 +584,10 @@ Partial Public Class ctlToolWindow
         Dim VarResult As Object = System.Reflection.Missing.Value
 
         rsMaxStringID = cn.Execute(SQL, VarResult)
-        MaxStringID = CType(rsMaxStringID.Fields(0).Value, Integer)
+        If Not IsDBNull(rsMaxStringID.Fields(0).Value) Then
+            MaxStringID = CType(rsMaxStringID.Fields(0).Value, Integer)
+        End If
+        rsMaxStringID.Close()
         ' ReDim gives an inclusive upper bound, so a maximum StringID of 57 yields 58 flags,
         ' indexed 0 to 57, and any existing StringID can be used as an index.
         ReDim bLocked(MaxStringID)
