@@ -32,12 +32,11 @@ Partial Public Class ctlToolWindow
 
                 ' If database exists, use it !!!
 
-                clsMessage.ShowMessage( _
+                dlgRes = clsMessage.ShowMessage( _
                     MLString.ml_string(228, "Project Database File") & vbCrLf _
                     & PdbPath & vbCrLf _
                     & MLString.ml_string(229, "already exists.") & vbCrLf _
                     & MLString.ml_string(230, "This file will be used."), MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
-                dlgRes = DialogResult.OK
 
             Else
                 If Not System.IO.File.Exists(AddInSettings.PdbTemplate) Then
