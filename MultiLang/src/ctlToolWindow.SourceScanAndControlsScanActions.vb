@@ -608,6 +608,8 @@ Partial Public Class ctlToolWindow
 				End If
 			Next Index
 		End With
+		CmdResults.Close()
+		CmdResults = Nothing
 	End Sub
 
 	Private Sub RestoreControlsExpandStatus()
@@ -637,6 +639,8 @@ Partial Public Class ctlToolWindow
 				End Select
 			Next Index
 		End With
+		CmdResults.Close()
+		CmdResults = Nothing
 	End Sub
 
 #End Region
