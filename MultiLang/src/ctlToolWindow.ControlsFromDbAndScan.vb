@@ -227,6 +227,8 @@ Partial Public Class ctlToolWindow
 
         ' rsTexts is held in the field only for the duration of this load.
         rsTexts = Nothing
+        rsProps.Close()
+        rsControls.Close()
 
     End Sub
 
