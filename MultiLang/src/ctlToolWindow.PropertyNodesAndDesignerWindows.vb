@@ -240,11 +240,11 @@ Private Sub AddPropertyNodes(ByVal ControlNameDot As String, ByVal ParentIndex A
 						If ActProperty.IsBrowsable Then
 							Dim colProperty As ICollection
 							If GetType(System.Collections.ICollection).IsAssignableFrom(PropertyType) Then
-								colProperty = CType(ActProperty.GetValue(Ctrl), ICollection)
-								' ReDim takes an upper bound, so Count 3 gives slots 0 to 3. The
-								' extra last slot stays Nothing, and the loop stops at Count - 1.
-								ReDim ctrlPropValue(colProperty.Count)
 								Try
+									colProperty = CType(ActProperty.GetValue(Ctrl), ICollection)
+									' ReDim takes an upper bound, so Count 3 gives slots 0 to 3. The
+									' extra last slot stays Nothing, and the loop stops at Count - 1.
+									ReDim ctrlPropValue(colProperty.Count)
 									colProperty.CopyTo(ctrlPropValue, 0)
 									For iIndex = 0 To colProperty.Count - 1
 										Dim ctrlPropKey As String
