@@ -634,8 +634,8 @@ Partial Public Class ctlToolWindow
                 If IsDBNull(.Fields("ResourceName").Value) OrElse .Fields("ResourceName").Value <> ResourceName Then
 
                     ' A missing or different ResourceName invalidates the row. With Create, a new
-                    ' StringID replaces the old one; without it, the row is deleted, and a later
-                    ' call with Create adds a fresh row.
+                    ' StringID replaces the old one; otherwise the row is deleted unless the pdb is
+                    ' read-only, and a later call with Create adds a fresh row.
                     If Create And Not CurrentProject.PdbReadOnly Then
                         'Empty string has no resource string
                         lret = CurrentProject.GetNewStringID(ContainsEscape)
@@ -645,7 +645,7 @@ Partial Public Class ctlToolWindow
                         .Update()
                         Selected = True
                     Else
-                        .Delete(ADODB.AffectEnum.adAffectCurrent)
+                        If Not CurrentProject.PdbReadOnly Then .Delete(ADODB.AffectEnum.adAffectCurrent)
                         lret = -1
                         Selected = False
                     End If
@@ -654,7 +654,7 @@ Partial Public Class ctlToolWindow
                     'Try to get stringID, create new if empty and Flag Create is set
                     'This part will never be reached if resourcestringname is "EMPTY_LABEL".
                     If IsDBNull(.Fields("StringID").Value) Then
-                        If Create Then
+                        If Create And Not CurrentProject.PdbReadOnly Then
                             lret = CurrentProject.GetNewStringID(ContainsEscape)
                             .Fields("StringID").Value = lret
                             .Update()
