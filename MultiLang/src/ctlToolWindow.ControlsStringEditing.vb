@@ -35,11 +35,12 @@ Partial Public Class ctlToolWindow
         End If
         rsTexts.Fields("LanguageText").Value = Text
 
-        ' A failed Update is reported with the text and its length rather than rethrown, so the
-        ' caller carries on as if the text were stored.
+        ' A failed Update is reported with the text and its length rather than rethrown, and the
+        ' pending change is cancelled so the recordset stays usable.
         Try
             rsTexts.Update()
         Catch e As Exception
+            rsTexts.CancelUpdate()
             clsMessage.ShowMessage(ml_string(258, "Error storing string in database:") & vbNewLine & ml_string(259, "Length = ") & Len(Text) & vbNewLine & ml_string(260, "String = ") & Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Try
     End Sub
@@ -206,6 +207,7 @@ Partial Public Class ctlToolWindow
                 End If
                 TempRS.MoveNext()
             Loop
+            TempRS.Close()
 
         End If
 

@@ -93,7 +93,7 @@ namespace ADODB
 
     class Row
     {
-        public object[] V; public bool[] Changed; public long Rid; public bool New, Deleted;
+        public object[] V, Old; public bool[] Changed; public long Rid; public bool New, Deleted;
         public bool Pending { get { return New || Deleted || Changed.Contains(true); } }
     }
 
@@ -166,6 +166,12 @@ namespace ADODB
         public void Requery() { Leave(); Load(conn, src, lockType, args); }
         public void Close() { Leave(); all.Clear(); view.Clear(); Names.Clear(); }
         public void Update() { if (!Batch) Flush(Cur); }
+        public void CancelUpdate()
+        {
+            var r = Cur;
+            if (r.New) { all.Remove(r); view.RemoveAt(pos); }
+            else if (r.Old != null) { r.V = r.Old; r.Old = null; r.Changed = new bool[Names.Count]; }
+        }
         public void UpdateBatch(AffectEnum AffectRecords = AffectEnum.adAffectAll) { foreach (var r in all.ToList()) Flush(r); }
 
         public object Filter
@@ -222,7 +228,7 @@ namespace ADODB
             else
                 conn.Run("UPDATE [" + table + "] SET " + string.Join(", ", ch.Select(i => "[" + Names[i] + "] = ?")) + " WHERE rowid = ?",
                     ch.Select(i => r.V[i]).Concat(new object[] { r.Rid }).ToArray());
-            r.Changed = new bool[Names.Count];
+            r.Changed = new bool[Names.Count]; r.Old = null;
         }
 
         // ADO filter/find criteria: Col op value [AND ...], value a 'string', number, True/False or NULL
@@ -293,7 +299,7 @@ namespace ADODB
         public object Value
         {
             get { return rs.Cur.V[Ix]; }
-            set { var r = rs.Cur; r.V[Ix] = value ?? DBNull.Value; r.Changed[Ix] = true; }
+            set { var r = rs.Cur; if (r.Old == null) r.Old = (object[])r.V.Clone(); r.V[Ix] = value ?? DBNull.Value; r.Changed[Ix] = true; }
         }
 
         public int ActualSize
