@@ -13,6 +13,9 @@ Partial Public Class ctlToolWindow
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If
+            RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf LanguageChangedHandler
+            If Not (Grap Is Nothing) Then Grap.Dispose()
+            If Not (Bmp1716 Is Nothing) Then Bmp1716.Dispose()
         End If
         ' Runs on both paths, so the base control always releases its handle.
         MyBase.Dispose(disposing)
@@ -82,7 +85,7 @@ Partial Public Class ctlToolWindow
 
     Private Parser2 As New clsSourceParser2
 
-    Private RegExStartWinRegion As New Regex("^\s*\#\s*Region.*(Windows)|(Component)", RegexOptions.IgnoreCase)
+    Private RegExStartWinRegion As New Regex("^\s*\#\s*Region.*(Windows|Component)", RegexOptions.IgnoreCase)
     Private RegExEndWinRegion As New Regex("^\s*\#\s*End\s*Region", RegexOptions.IgnoreCase)
     ''' <summary>
     ''' Matches only the declaration line; the body is found by scanning on until RegExEndInitComp
