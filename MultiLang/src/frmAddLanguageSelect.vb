@@ -222,6 +222,7 @@ Public Class frmAddLanguageSelect
 
 			If SubMain Is Nothing Then
                 clsMessage.ShowMessage(MLString.ml_string(431, "Main function not found."), MessageBoxButtons.OK, MessageBoxIcon.Information)
+                reqShowSelect.ImageIndex = 2
 			Else
 				Dim ep As EditPoint = SubMain.StartPoint.CreateEditPoint
 				Dim rv As Boolean = ep.FindPattern("frmLang.LoadSettingsAndShow")
@@ -405,6 +406,7 @@ Public Class frmAddLanguageSelect
 				Dim PitFromTempFile As ProjectItem
 				PitFromTempFile = AddFromTemplate(CurrentProject.Project.ProjectItems, LSTemplate)
 				PitFromTempHeader_h = AddFromTemplate(CurrentProject.Project.ProjectItems, LSTemplate_h)
+				If PitFromTempHeader_h Is Nothing Then Return
 				' The .resx file is added under the header item, not at project level.
 				AddFromTemplate(PitFromTempHeader_h.ProjectItems, LSTemplate_resx)
 				' Modify the RootNamespace ( STARTED )
@@ -457,7 +459,7 @@ Public Class frmAddLanguageSelect
 			swModule.WriteLine("  frmLang = Nothing")
 			swModule.WriteLine("  ")
             swModule.WriteLine(MLString.ml_string(308, "  'Now start the application"))
-			swModule.WriteLine("  Application.Run(New " & tp(1) & "())")
+			If tp IsNot Nothing Then swModule.WriteLine("  Application.Run(New " & tp(1) & "())")
 			swModule.WriteLine("  ")
 			swModule.WriteLine("  End Sub")
 			swModule.WriteLine("End Module")
@@ -514,6 +516,7 @@ Public Class frmAddLanguageSelect
 					ep2.Insert(vbCrLf & vbCrLf & "    //" & MLString.ml_string(307, "Show the language select dialog") & vbCrLf & "    SelectLanguage* frmLang = new SelectLanguage() ;" & vbCrLf & "    frmLang->LoadSettingsAndShow() ;" & vbCrLf & "    dynamic_cast<IDisposable*>(frmLang)->Dispose() ;" & vbCrLf & "    frmLang = NULL ;" & vbCrLf & vbCrLf)
 
 					' Add "#include "SelectLanguage.h" to Top of Document
+					ep.StartOfDocument()
 					If (Not ep.FindPattern(LSCompName_h, vsFindOptions.vsFindOptionsMatchInHiddenText)) Then
 						' The include goes on the line after the stdafx.h include, or at the very
 						' top when there is none.
