@@ -42,6 +42,8 @@ Public Class frmConcurrentUsers
         End With
 
         ' Modal, so this returns only after the dialog closes.
+        RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
+        AddHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
         Me.ShowDialog()
     End Sub
 
@@ -55,6 +57,10 @@ Public Class frmConcurrentUsers
 
     Private Sub frmConcurrentUsers_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
 
+    End Sub
+
+    Private Sub frmConcurrentUsers_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
     End Sub
 
     Private Sub ml_UpdateControls()
