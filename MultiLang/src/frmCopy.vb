@@ -95,14 +95,20 @@ Partial Public Class frmCopy
         Select Case CopyInfo.Scope1
             Case enumCopyScope.csSingleText
                 ' Single-text scope needs a StringID; with -1 the saved choice falls back to
-                ' component scope.
+                ' component scope, or to project scope when no ProjectItem was passed.
                 If StringID <> -1 Then
                     rbScopeSingle.Checked = True
-                Else
+                ElseIf pit IsNot Nothing Then
                     rbScopeComponent.Checked = True
+                Else
+                    rbScopeProject.Checked = True
                 End If
             Case enumCopyScope.csComponent
-                rbScopeComponent.Checked = True
+                If pit IsNot Nothing Then
+                    rbScopeComponent.Checked = True
+                Else
+                    rbScopeProject.Checked = True
+                End If
             Case enumCopyScope.csProject
                 rbScopeProject.Checked = True
         End Select
@@ -117,7 +123,11 @@ Partial Public Class frmCopy
                 rbBoth.Checked = True
         End Select
 
-        lblSelectedText.Text = CurrentText
+        If rbFromSelected.Checked Then
+            cbFromLanguage_SelectedIndexChanged(Me, EventArgs.Empty)
+        Else
+            lblSelectedText.Text = CurrentText
+        End If
         If pit Is Nothing Then
             lblComponent.Text = ""
         Else
@@ -189,6 +199,7 @@ Partial Public Class frmCopy
             CopyInfo.ComponentName = lblComponent.Text
         End If
         ' Without the recordset, later combo changes fall back to mCurrentText.
+        If rsTexts IsNot Nothing Then rsTexts.Close()
         rsTexts = Nothing
     End Function
 
