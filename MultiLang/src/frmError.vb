@@ -36,7 +36,10 @@ Partial Public Class frmError
 
         ' This blocks until the form closes. btContinue is both the Accept and the Cancel button,
         ' so Enter or Esc also closes it.
+        RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
+        AddHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
         Me.ShowDialog()
+        RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
     End Sub
 
     Private Function ReportString() As String
@@ -84,11 +87,13 @@ Partial Public Class frmError
             If sfd.ShowDialog() = DialogResult.OK Then
                 fs = CType(sfd.OpenFile, System.IO.FileStream)
                 Dim sw As New System.IO.StreamWriter(fs)
-                sw.Write(ReportString())
-
-                ' Closing the writer first flushes its buffered report text into the file stream.
-                sw.Close()
-                fs.Close()
+                Try
+                    sw.Write(ReportString())
+                Finally
+                    ' Closing the writer first flushes its buffered report text into the file stream.
+                    sw.Close()
+                    fs.Close()
+                End Try
             End If
         Catch ex As Exception
             clsMessage.ShowMessage(MLString.ml_string(318, "Error saving report.") & vbNewLine & _
@@ -140,10 +145,10 @@ Partial Public Class frmError
         lblEceptionCaption.Text = MLString.ml_string(104, "Exception")
         lblProgramError.Text = MLString.ml_string(95, "Program Error")
         lblStackCaption.Text = MLString.ml_string(98, "Stack Trace")
-        lblVersion.Text = MLString.ml_string(97, "???")
+        lblVersion.Text = VersionString
         lblVersionCaption.Text = MLString.ml_string(96, "Version")
 
-        txtStackTrace.Text = MLString.ml_string(99, "TextBox1")
+        If mExc IsNot Nothing Then txtStackTrace.Text = mExc.StackTrace
 
     End Sub
 
