@@ -465,9 +465,10 @@ Partial Public Class frmExcel
             .Clear()
 
             For Each Worksheet In ExcelWorkbook.Worksheets
+                If Worksheet.Name <> cboWorksheet.Text Then Continue For
                 UsedRange = Worksheet.UsedRange
                 ColumsMax = UsedRange.Columns.Count
-                ' Column 1 is skipped. Every worksheet is scanned, not only the chosen one.
+                ' Column 1 is skipped. Only the chosen worksheet is scanned.
                 For ColumIndex = 2 To ColumsMax
                     'Read languagename and search for corresponding ID on next line
                     LanguageName = Worksheet.Cells(2, ColumIndex).Text
@@ -483,7 +484,7 @@ Partial Public Class frmExcel
                         Else
                             Item = .FindItemData(0, LanguageID)
                         End If
-                        ' An ID found in several columns or sheets is added once, keeping the
+                        ' An ID found in several columns is added once, keeping the
                         ' first name seen.
                         If Item = -1 Then
                             Item = .AddItem(LanguageName)
@@ -499,6 +500,10 @@ Partial Public Class frmExcel
             .BulkUpdate = False
         End With 'stLanguages
 
+    End Sub
+
+    Private Sub cboWorksheet_SheetChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cboWorksheet.SelectedIndexChanged
+        If optImport.Checked Then InitLanguageDone = False
     End Sub
 
     Private Sub btStart_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btStart.Click
