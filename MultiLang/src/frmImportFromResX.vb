@@ -38,15 +38,21 @@ Public Class frmImportFromResX
             CType(oDte.Windows.Item(EnvDTE.Constants.vsext_wk_SProjectWindow).Object, EnvDTE.UIHierarchy)
         BinPath = SolutionName & "\" & ProjectName & "\bin"
 
-        ' GetItem throws when the bin folder is not in the tree. That is taken to mean Show All
-        ' Files is off, so it is switched on to expose the files the search needs.
+        ' GetItem throws when the bin folder is not in the tree, which happens when Show All Files
+        ' is off or the project has not been built. The setting is then toggled, and the item
+        ' counts before and after tell whether it was on, so the search sees all files.
         Try
             Dim FirstItem As EnvDTE.UIHierarchyItem
             FirstItem = uihSolutionExplorer.GetItem(BinPath)
             OldShowAll = True
         Catch
-            OldShowAll = False
+            Dim CountBefore As Integer = CountItemsRecursive(uihSolutionExplorer.GetItem(BasePathSolnExpl).UIHierarchyItems)
             oDte.ExecuteCommand("Project.ShowAllFiles")
+            ' Fewer items after the toggle means Show All Files was on and is now off.
+            OldShowAll = CountItemsRecursive(uihSolutionExplorer.GetItem(BasePathSolnExpl).UIHierarchyItems) < CountBefore
+            If OldShowAll Then
+                oDte.ExecuteCommand("Project.ShowAllFiles")
+            End If
         End Try
 
         Dim ResourceCultures As New MyCultureInfoCollection
@@ -70,8 +76,8 @@ Public Class frmImportFromResX
         End With ' clbLanguages.Items
 
         ' Project.ShowAllFiles toggles, so running it again restores the user's setting. It runs
-        ' only when this method turned the setting on, and only after the search, which needs the
-        ' full tree.
+        ' only when this method left the setting toggled, and only after the search, which needs
+        ' the full tree.
         If Not OldShowAll Then
             oDte.ExecuteCommand("Project.ShowAllFiles")
         End If
@@ -124,6 +130,18 @@ Public Class frmImportFromResX
         Next ' CurrentItem
 
     End Sub
+
+    Private Function CountItemsRecursive(ByVal Items As EnvDTE.UIHierarchyItems) As Integer
+        Dim CurrentItem As EnvDTE.UIHierarchyItem
+        Dim Count As Integer = 0
+        For Each CurrentItem In Items
+            Count += 1
+            If Not CurrentItem.UIHierarchyItems Is Nothing Then
+                Count += CountItemsRecursive(CurrentItem.UIHierarchyItems)
+            End If
+        Next ' CurrentItem
+        Return Count
+    End Function
 
     Private Sub SelectDeselectAll(ByVal Value As Boolean)
         Dim I As Integer
