@@ -131,6 +131,8 @@ Public Class frmLanguageSwitching
         ' every button handler has finished.
         mstControls = Nothing
 
+        Return iResult
+
     End Function
 
     ''' <summary>
@@ -316,7 +318,8 @@ Public Class frmLanguageSwitching
                     "{FAE04EC0-301F-11D3-BF4B-00C04F79EFBC}", _
                     "{20D4826A-C6FA-45db-90F4-C717570B9F32}", _
                     "{8BC9CEB8-8B4A-11D0-8D11-00A0C91BC942}" ' Managed C++
-                    Dim otf As VSLangProj.VSProject = CType(CurrentProject.Project.Object, VSLangProj.VSProject)
+                    Dim otf As VSLangProj.VSProject = TryCast(CurrentProject.Project.Object, VSLangProj.VSProject)
+                    If otf Is Nothing Then Exit Select
                     Dim oai As VSLangProj.Reference
                     bFound = False
                     For Each oai In otf.References
@@ -706,7 +709,7 @@ Public Class frmLanguageSwitching
         Dim bFound As Boolean
         Dim aoProject As EnvDTE.Project
         Dim sSrc As String
-        Dim sTemplateFile As String
+        Dim sTemplateFile As String = ""
 
         ' Check if the MLRuntime project is present
         bFound = False
@@ -785,6 +788,7 @@ Public Class frmLanguageSwitching
                 ' The loop exits right after Remove, so the enumeration does not continue over the
                 ' changed Projects collection.
                 oDTE.Solution.Remove(aoProject)
+                mMLRuntimeProject = Nothing
                 stActions.CellPicture(enumActionsRows.rowProjectMLRuntime, enumActionsColumns.colDone) = mGreenCheck
                 stActions.CellText(enumActionsRows.rowProjectMLRuntime, enumActionsColumns.colDone) = "Removed"
                 Exit For
@@ -822,7 +826,8 @@ Public Class frmLanguageSwitching
                 "{20D4826A-C6FA-45db-90F4-C717570B9F32}", _
                 "{8BC9CEB8-8B4A-11D0-8D11-00A0C91BC942}" ' Managed C++
 
-                otf = CType(CurrentProject.Project.Object, VSLangProj.VSProject)
+                otf = TryCast(CurrentProject.Project.Object, VSLangProj.VSProject)
+                If otf Is Nothing Then Exit Select
 
                 bFound = False
                 For Each oai In otf.References
@@ -878,7 +883,8 @@ Public Class frmLanguageSwitching
                 "{20D4826A-C6FA-45db-90F4-C717570B9F32}", _
                 "{8BC9CEB8-8B4A-11D0-8D11-00A0C91BC942}" ' Managed C++
 
-                otf = CType(CurrentProject.Project.Object, VSLangProj.VSProject)
+                otf = TryCast(CurrentProject.Project.Object, VSLangProj.VSProject)
+                If otf Is Nothing Then Exit Select
 
                 ' Remove the reference if present
                 For Each oai In otf.References
