@@ -23,13 +23,15 @@ Public Class frmOriginalLanguage
         ' Always opens on the Language tab, whatever tab was left selected last time.
         Me.tcOptions.SelectedTab = Me.tpLanguage
         ShowDialog()
-        ' The selection is passed back whichever button closed the dialog; with no selection the
+        ' The selection is passed back only when the dialog was closed with OK; with no selection the
         ' result is forced to Cancel.
-        ciOriginal = LangList.SelectedMyCulture
-        If ciOriginal Is Nothing Then
-            Response = DialogResult.Cancel
-        Else
-            PrjProps.Save()
+        If Response = DialogResult.OK Then
+            ciOriginal = LangList.SelectedMyCulture
+            If ciOriginal Is Nothing Then
+                Response = DialogResult.Cancel
+            Else
+                PrjProps.Save()
+            End If
         End If
         ShowLangDialog = Response
     End Function
