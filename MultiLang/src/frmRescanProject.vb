@@ -118,7 +118,7 @@ Public Class frmRescanProject
 		Me.Label1.Text = MLString.ml_string(163, "The current project is")
 		Me.Label3.Text = MLString.ml_string(161, "Select ""Rescan"" to rescan the controls and the source code of the current project for strings.")
 		Me.Label4.Text = MLString.ml_string(160, "You can rescan the project at any time using the rescan button on the toolbar at the top of the Multi-Language Add-In's window.")
-		Me.lblProjectName.Text = MLString.ml_string(162, "Project1")
+		If Not Me.Visible Then Me.lblProjectName.Text = MLString.ml_string(162, "Project1")
 		Me.lblTitle.Text = MLString.ml_string(164, "Rescan Project")
 		
 		
