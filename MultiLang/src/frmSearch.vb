@@ -100,7 +100,7 @@ Public Class frmSearch
             ' The chosen language is stored only in selected-language mode; other modes keep the
             ' previous SearchLangId.
             cultureInfo = CType(cboLanguages.SelectedItem, MyCultureInfo)
-            SearchInfo.SearchLangId = cultureInfo.CultureInfo.LCID
+            If cultureInfo IsNot Nothing Then SearchInfo.SearchLangId = cultureInfo.CultureInfo.LCID
         End If
         If optControls.Checked Then
             SearchInfo.SearchMode = enumSearchMode.smControls
