@@ -63,6 +63,7 @@ Public Class frmSelectFont
                     Dim NewFont As Drawing.Font = New Drawing.Font(aFont, FontSize)
                     Dim newOLEFont As stdole.StdFont = modGlobal.OLECvt.ToOLEFont(NewFont)
                     .CellFont(Index, colNames.colSample) = newOLEFont
+                    NewFont.Dispose()
                 End If
             Next aFont
             .BulkUpdate = False
@@ -142,7 +143,9 @@ Public Class frmSelectFont
                         Dim NewFont As Drawing.Font = New Drawing.Font(aFont, mFontSize)
                         Dim newOLEFont As stdole.StdFont = modGlobal.OLECvt.ToOLEFont(NewFont)
                         .CellFont(RowIndex, colNames.colSample) = newOLEFont
+                        NewFont.Dispose()
                     End If
+                    aFont.Dispose()
                 Next
             End With
             Exit Sub

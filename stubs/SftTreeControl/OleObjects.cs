@@ -18,7 +18,7 @@ namespace SftTreeControl
 
     public class OleFont : StdFont, IFontDisp
     {
-        public OleFont(System.Drawing.Font font) { Font = font; }
+        public OleFont(System.Drawing.Font font) { Font = (System.Drawing.Font)font.Clone(); }
         public System.Drawing.Font Font { get; }
         public string Name { get => Font.Name; set => throw new NotSupportedException(); }
         public decimal Size { get => (decimal)Font.SizeInPoints; set => throw new NotSupportedException(); }
