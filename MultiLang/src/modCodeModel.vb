@@ -221,6 +221,8 @@ Module modCodeModel
                     ' and whole lines are deleted from its first line through the start of the
                     ' line after its last, line break included, so the new text lands where the
                     ' old began.
+                    Dim CompToProcess As Integer
+                    IndexForComponentInControlsTree(Pit.Name, CompToProcess)
                     ElementToAddItem = FindFunctionRecursive2(ce, "ml_UpdateControls")
                     If Not ElementToAddItem Is Nothing Then
                         InsertEp = ElementToAddItem.StartPoint.CreateEditPoint()
@@ -232,7 +234,7 @@ Module modCodeModel
                         LastEp.StartOfLine()
                         LastEp.LineDown(1)
                         'We have the start and end points of the function...delete it.
-                        InsertEp.Delete(LastEp)
+                        If CompToProcess <> -1 Then InsertEp.Delete(LastEp)
                     Else
                         ' With no existing method, the code goes at the start of the class's
                         ' closing line, indented two spaces deeper than that line.
@@ -242,10 +244,8 @@ Module modCodeModel
                         ma = re.Match(CurrentLineText)
                         Indent = ma.Value & "  "
                     End If
-                    Dim CompToProcess As Integer
                     ' -1 means the item has no component row in the controls tree. Nothing is
                     ' inserted and no callback fires.
-                    IndexForComponentInControlsTree(Pit.Name, CompToProcess)
                     If CompToProcess <> -1 Then
                         ' The three groups of project kinds select VB, C# and C++ syntax. The
                         ' header here, the property lines and the footer below must use the same
@@ -308,7 +308,7 @@ Module modCodeModel
                                             RawCompilerName = Replace(RawCompilerName, "$this", "this")
                                             Dim MlProperty As String
                                             ' C# escapes embedded quotes with a backslash.
-                                            MlProperty = Replace(FirstString, """", "\""")
+                                            MlProperty = Replace(Replace(FirstString, "\", "\\"), """", "\""")
                                             InsertEp.Insert(Indent & "  " & RawCompilerName & " = ml.ml_string(" & _
                                              ci.StringID & ", """ & MlProperty & """ ) ;" & vbCrLf)
                                         Case "{8BC9CEB8-8B4A-11D0-8D11-00A0C91BC942}"
@@ -318,7 +318,7 @@ Module modCodeModel
                                             ' "this->button1->Text".
                                             CompilerName = Replace(RawCompilerName, ".", "->")
                                             Dim MlProperty As String
-                                            MlProperty = Replace(FirstString, """", "\""")
+                                            MlProperty = Replace(Replace(FirstString, "\", "\\"), """", "\""")
                                             InsertEp.Insert(Indent & "  " & CompilerName & " = ML_STRING(" & _
                                              ci.StringID & ", """ & MlProperty & """ ) ;" & vbCrLf)
                                     End Select

@@ -229,10 +229,15 @@ Partial Public Class HostTests
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
 
-        <Theory, InlineData("VbApp", "Form1.vb", "Sub ml_UpdateControls"), InlineData("CsApp", "Form1.cs", "void ml_UpdateControls")>
-        Public Sub AlternativeSupport_AddsAndRemovesMlUpdateControls(ByVal name As String, ByVal form As String, ByVal method As String)
+        <Theory, InlineData("VbApp", "Form1.vb", "Sub ml_UpdateControls", "Label1", ", ""C:\Temp"" )"), InlineData("CsApp", "Form1.cs", "void ml_UpdateControls", "label1", ", ""C:\\Temp"" )")>
+        Public Sub AlternativeSupport_AddsAndRemovesMlUpdateControls(ByVal name As String, ByVal form As String, ByVal method As String, ByVal label As String, ByVal literal As String)
             Scan(name)
             AddGerman()
+            ' A current text with a backslash is written as a literal of the form's language.
+            H.Click(H.Tool.stControls, Row(label, "Text"), 3)
+            Pump()
+            H.Type(H.Tool.stControls, "C:\Temp")
+            Pump()
             H.Reply(Of frmProjectProperties)(Sub(f)
                                                  f.PrjProps.rbAlternative.Checked = True
                                                  f.btOk.PerformClick()
@@ -247,6 +252,7 @@ Partial Public Class HostTests
                 Resources("AlternativeSupport")
                 H.D.ExecuteCommand("File.SaveAll", "")
                 Assert.Equal(add, File.ReadAllText(Path.Combine(H.Dir, form)).Contains(method))
+                Assert.Equal(add, File.ReadAllText(Path.Combine(H.Dir, form)).Contains(literal))
                 Assert.DoesNotContain("frmError", H.Seen)
             Next
         End Sub
