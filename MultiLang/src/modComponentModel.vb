@@ -24,6 +24,7 @@ Module modComponentModel
         If modGlobal.CurrentProject.Project.Kind = "{8BC9CEB8-8B4A-11D0-8D11-00A0C91BC942}" Then
             If Not Pit.FileCodeModel Is Nothing Then
                 Dim SolExp As UIHierarchyItem = MultiLang.modComponentModel.SolutionExplorerNode(Pit)
+                If SolExp Is Nothing Then Return Nothing
                 SolExp.Select(vsUISelectionType.vsUISelectionTypeSelect)
                 If CType(oDte, EnvDTE._DTE).Commands.Item("View.ViewDesigner", -1).IsAvailable Then
                     Dim win As Window = Nothing
