@@ -164,6 +164,7 @@ Module modResXUtil
             End If
 
         Next
+        rs.Close()
         rs = Nothing
     End Sub
 End Module
