@@ -58,6 +58,7 @@ Partial Public Class frmExcel
 		' Other managed objects are touched only when disposing is True; on a finalizer call
 		' (False) they may already be collected.
 		If disposing Then
+			RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
 			' components stays Nothing when the designer created no components, so the check
 			' avoids a null reference.
 			If Not components Is Nothing Then

@@ -9,6 +9,7 @@ Partial Public Class frmProjectProperties
 	'Form overrides dispose to clean up the component list.
 	Protected Overloads Overrides Sub Dispose(ByVal Disposing As Boolean)
 		If Disposing Then
+			RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
 			If Not components Is Nothing Then
                 components.Dispose()
             End If

@@ -6,6 +6,7 @@ Partial Class frmSelectFont
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If

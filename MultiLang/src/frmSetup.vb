@@ -29,6 +29,7 @@ Partial Public Class frmSetup
         ' disposing is True only for an explicit Dispose call. From the finalizer, other managed
         ' objects may already be finalized, so the component list is touched only here.
         If disposing Then
+            RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
             ' components stays Nothing when the designer created no container, so it is checked
             ' before use.
             If Not (components Is Nothing) Then
