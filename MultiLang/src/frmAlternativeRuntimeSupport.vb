@@ -99,7 +99,7 @@ Public Class frmAlternativeRuntimeSupport
         InitComponentList()
 
         With Me
-            Dim res As DialogResult = .ShowDialog()
+            AddSupport = .ShowDialog()
         End With
 
         ' Cleared once the dialog closes, so the form keeps no reference to the caller's tree.
