@@ -4,6 +4,7 @@ Partial Class ctlFileName
     'UserControl overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
         If disposing Then
+            RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
             If Not (components Is Nothing) Then
                 components.Dispose()
             End If

@@ -58,8 +58,4 @@ Public Class ctlFileName
         btBrowse.Text = MLString.ml_string(1, "...")
     End Sub
 
-    Private Sub ctlFileName_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
-        RemoveHandler MlRuntime.MlRuntime.LanguageChanged, AddressOf ml_UpdateControls
-    End Sub
-
 End Class
