@@ -368,10 +368,10 @@ Partial Public Class ctlToolWindow
                             AddError(ml_string(280, "Failed to get child object") & WriteInfo.FullPropName)
                         Else
                             ExportPropertyNodes(ic, LangColumn, ChildCtrl)
-                            ' The recursion has already handled the child's rows, so they are
-                            ' skipped here.
-                            ic = ic + .DependentCount(ic, enumSftTreeLevels.stLevelAllDependents)
                         End If
+                        ' The recursion has already handled the child's rows, or they belong to a
+                        ' child that is gone, so they are skipped here.
+                        ic = ic + .DependentCount(ic, enumSftTreeLevels.stLevelAllDependents)
                 End Select
                 IncrementProgressBar()
                 ic = ic + 1
@@ -767,8 +767,8 @@ Partial Public Class ctlToolWindow
                             AddError(ml_string(280, "Failed to get child object") & WriteInfo.FullPropName)
                         Else
                             CompareResourcesForPropertyNodes(ic, LangColumn, ChildCtrl)
-                            ic = ic + .DependentCount(ic, enumSftTreeLevels.stLevelAllDependents)
                         End If
+                        ic = ic + .DependentCount(ic, enumSftTreeLevels.stLevelAllDependents)
                 End Select
                 IncrementProgressBar()
                 ic = ic + 1

@@ -185,10 +185,10 @@ Partial Public Class ctlToolWindow
                             AddError(ml_string(280, "Failed to get child object") & oCni.FullPropName)
                         Else
                             ImportPropertyNodes(Index, mci, Ctrl1, LicenseFailed)
-                            ' The child's rows were handled by the recursive call, so skip past
-                            ' them here, as with array elements above.
-                            Index = Index + .DependentCount(Index, 1)
                         End If
+                        ' The child's rows were handled by the recursive call, or belong to a
+                        ' child that is gone, so skip past them here, as with array elements above.
+                        Index = Index + .DependentCount(Index, 1)
                 End Select
 
                 IncrementProgressBar()

@@ -294,5 +294,28 @@ Partial Public Class HostTests
             Assert.Equal("Saluer", H.Db("SELECT LanguageText FROM GeneralTexts WHERE LanguageID = 12"))
             Assert.DoesNotContain("frmError", H.Seen)
         End Sub
+
+        <Fact>
+        Public Sub ImportAndCompare_LeaveTheRowsOfAListViewItemDeletedSinceTheScan()
+            H.Start("VbApp")
+            Dim form As String = Path.Combine(H.Dir, "Form1.Designer.vb")
+            File.WriteAllText(form, File.ReadAllText(form).Replace("        Me.Name = ""Form1""", String.Join(vbLf, {"        Me.ListView1 = New System.Windows.Forms.ListView()", "        Me.ListView1.Text = ""Fruit""", "        Me.ListView1.Items.Add(""Alpha"")", "        Me.Controls.Add(Me.ListView1)", "        Me.Name = ""Form1"""})))
+            H.SelectProject()
+            Pump()
+            H.Press(H.Tool.tbRefresh)
+            H.Pick("RescanControls")
+            Pump()
+            CType(Designer("VbApp").Container.Components("ListView1"), ListView).Items.Clear()
+            WriteResx("Form1.fr.resx", "ListView1.Text", "Obst")
+            H.Reply(Of frmImportFromResX)(Sub(f) f.btImport.PerformClick())
+            Resources("ImportResources")
+            Dim fr As Integer = CurrentProject.Languages.GetByRfc1766Name("fr").ControlsColumn
+            ' The ListView's own Text is neither imported into the item's row nor compared with it.
+            Assert.Equal("Alpha", H.Tool.stControls.get_CellText(Row("Items(0)", "Text"), fr))
+            Resources("CompareResources")
+            Dim tip As String = Nothing
+            Look(Row("Items(0)", "Text"), fr, tip)
+            Assert.DoesNotContain("Obst", tip)
+        End Sub
     End Class
 End Class
