@@ -313,16 +313,16 @@ Public Class SubStringInfo
                 ' Octal code has begun: backtrace for beginning
                 iIdxStr = iIdxStr - 1
                 ' read the octal chars, then convert to unicode
-                While iIdxStr < InputString.Length AndAlso "01234567".IndexOf(InputString.Chars(iIdxStr)) <> -1
+                If iIdxStr < InputString.Length AndAlso "01234567".IndexOf(InputString.Chars(iIdxStr)) <> -1 Then
                   For iIdx2 = 1 To 2 ' Octal code has not more than 3 digits, therfore index shall run to 2
                     If (iIdxStr + iIdx2) >= InputString.Length OrElse "01234567".IndexOf(InputString.Chars(iIdxStr + iIdx2)) = -1 Then Exit For
                   Next
                   sHexStr = InputString.Substring(iIdxStr, iIdx2)
                   iIdxStr = iIdxStr + iIdx2
                   sb.AppendFormat("\X{0:X4}", CLng("&O" & sHexStr))
-                End While
+                End If
               Case "x"c
-                ' As with octal, hex digits left after one group start another group.
+                ' Hex digits left after one group start another group.
                 While (iIdxStr < InputString.Length AndAlso [Uri].IsHexDigit(InputString.Chars(iIdxStr)))
                   For iIdx2 = 1 To maxHexDigitsAccepted - 1
                     If (iIdxStr + iIdx2) >= InputString.Length OrElse Not [Uri].IsHexDigit(InputString.Chars(iIdxStr + iIdx2)) Then Exit For

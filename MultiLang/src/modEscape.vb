@@ -38,7 +38,7 @@ Module modEscape
                         Case "0"c
                             Result.Append(Chr(0))
                         Case "x"c
-                            While i < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i))
+                            If i < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i)) Then
                                 Dim n As Integer
                                 n = 1
                                 While n < 4 AndAlso i + n < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i + n))
@@ -46,24 +46,21 @@ Module modEscape
                                 End While
                                 Dim hexString As String = InputString.Substring(i, n)
                                 i = i + n
-                                Result.Append(Chr(CLng("&H" & hexString)))
-                            End While
+                                Result.Append(ChrW(CLng("&H" & hexString)))
+                            End If
                         Case "u"c
                             If i + 3 < InputString.Length Then
                                 Dim n As String
                                 n = InputString.Substring(i, 4)
                                 i = i + 4
-                                Result.Append(Chr(CLng("&H" & n)))
+                                Result.Append(ChrW(CLng("&H" & n)))
                             End If
                         Case "U"c
                             If i + 7 < InputString.Length Then
                                 Dim n As String
-                                n = InputString.Substring(i, 4)
-                                i = i + 4
-                                Result.Append(Chr(CLng("&H" & n)))
-                                n = InputString.Substring(i, 4)
-                                i = i + 4
-                                Result.Append(Chr(CLng("&H" & n)))
+                                n = InputString.Substring(i, 8)
+                                i = i + 8
+                                Result.Append(Char.ConvertFromUtf32(CInt("&H" & n)))
                             End If
                     End Select
                 End If
@@ -108,7 +105,7 @@ Module modEscape
                             Result.Append(vbVerticalTab)
                         Case "0"c, "1"c, "2"c, "3"c
                             i = i - 1
-                            While i < InputString.Length AndAlso "01234567".IndexOf(InputString.Chars(i)) <> -1
+                            If i < InputString.Length AndAlso "01234567".IndexOf(InputString.Chars(i)) <> -1 Then
                                 Dim n As Integer
                                 n = 1
                                 While n < 3 AndAlso i + n < InputString.Length AndAlso "01234567".IndexOf(InputString.Chars(i + n)) <> -1
@@ -116,10 +113,10 @@ Module modEscape
                                 End While
                                 Dim octalString As String = InputString.Substring(i, n)
                                 i = i + n
-                                Result.Append(Chr(CLng("&O" & octalString)))
-                            End While
+                                Result.Append(ChrW(CLng("&O" & octalString)))
+                            End If
                         Case "x"c, "X"c
-                            While i < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i))
+                            If i < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i)) Then
                                 Dim n As Integer
                                 n = 1
                                 While n < 4 AndAlso i + n < InputString.Length AndAlso System.Uri.IsHexDigit(InputString.Chars(i + n))
@@ -127,8 +124,8 @@ Module modEscape
                                 End While
                                 Dim hexString As String = InputString.Substring(i, n)
                                 i = i + n
-                                Result.Append(Chr(CLng("&H" & hexString)))
-                            End While
+                                Result.Append(ChrW(CLng("&H" & hexString)))
+                            End If
                     End Select
                 End If
             Else
